@@ -1,0 +1,69 @@
+Namespace ActiveDirectoryReports
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Button121 As Button
+    Friend WithEvents FlowLayoutPanel41 As FlowLayoutPanel
+    Friend WithEvents Button139 As Button
+    Friend WithEvents FlowLayoutPanel42 As FlowLayoutPanel
+    Friend WithEvents Button142 As Button
+    Friend WithEvents Button146 As Button
+    Friend WithEvents Button149 As Button
+    Friend WithEvents Button151 As Button
+    Friend WithEvents Button152 As Button
+    Friend WithEvents Button167 As Button
+    Friend WithEvents Button168 As Button
+    Friend WithEvents Button169 As Button
+    Friend WithEvents Button55 As Button
+    Friend WithEvents Button56 As Button
+    Friend WithEvents Button62 As Button
+    Friend WithEvents Button63 As Button
+    Friend WithEvents Button64 As Button
+    Friend WithEvents Button65 As Button
+    Friend WithEvents Button66 As Button
+    Friend WithEvents FlowLayoutPanel49 As FlowLayoutPanel
+    Friend WithEvents Button67 As Button
+    Friend WithEvents FlowLayoutPanel50 As FlowLayoutPanel
+    Friend WithEvents Button83 As Button
+    Friend WithEvents Button84 As Button
+    Friend WithEvents Button85 As Button
+    Friend WithEvents Button86 As Button
+    Friend WithEvents Button88 As Button
+    Friend WithEvents FlowLayoutPanel51 As FlowLayoutPanel
+    Friend WithEvents Button89 As Button
+    Friend WithEvents FlowLayoutPanel52 As FlowLayoutPanel
+    Friend WithEvents Button93 As Button
+    Friend WithEvents Button94 As Button
+    Friend WithEvents Button95 As Button
+    Friend WithEvents Button96 As Button
+    Friend WithEvents Button97 As Button
+    Friend WithEvents Button98 As Button
+    Friend WithEvents FlowLayoutPanel54 As FlowLayoutPanel
+    Friend WithEvents Button100 As Button
+    Friend WithEvents FlowLayoutPanel55 As FlowLayoutPanel
+    Friend WithEvents Button101 As Button
+    Friend WithEvents Button102 As Button
+    Friend WithEvents Button103 As Button
+    Friend WithEvents FlowLayoutPanel56 As FlowLayoutPanel
+    Friend WithEvents Button104 As Button
+    Friend WithEvents FlowLayoutPanel57 As FlowLayoutPanel
+    Friend WithEvents FlowLayoutPanel58 As FlowLayoutPanel
+    Friend WithEvents Button243 As Button
+    Friend WithEvents FlowLayoutPanel59 As FlowLayoutPanel
+    Friend WithEvents Button244 As Button
+    Friend WithEvents Button246 As Button
+    Friend WithEvents Button247 As Button
+    Friend WithEvents Button248 As Button
+    Friend WithEvents Button187 As Button
+    Friend WithEvents Button189 As Button
+    Friend WithEvents Button190 As Button
+    Friend WithEvents Button191 As Button
+    Friend WithEvents Button192 As Button
+    Friend WithEvents Label13 As Label
+    Friend WithEvents FlowLayoutPanel61 As FlowLayoutPanel
+    Friend WithEvents Panel10 As Panel
+    Friend WithEvents Label15 As Label
+    Friend WithEvents Label17 As Label
+    Friend WithEvents Button8 As Button
+End Class
+End Namespace

@@ -1,0 +1,75 @@
+Namespace ActiveDirectoryReports
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Button335 As Button
+    Friend WithEvents Label38 As Label
+    Friend WithEvents ToolStripMenuItem50 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem51 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator21 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem52 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator22 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem53 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem54 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem55 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator23 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem56 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator24 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem57 As ToolStripMenuItem
+    Friend WithEvents Button3 As Button
+    Friend WithEvents Button19 As Button
+    Friend WithEvents Button199 As Button
+    Friend WithEvents Button200 As Button
+    Friend WithEvents Button12 As Button
+    Friend WithEvents Button194 As Button
+    Friend WithEvents Timer3 As Timer
+    Friend WithEvents BtnFilt As Button
+    Friend WithEvents BtnMultiCond As Button
+    Friend WithEvents BtnInt As Button
+    Friend WithEvents BtnDate As Button
+    Friend WithEvents Button213 As Button
+    Friend WithEvents Button214 As Button
+    Friend WithEvents Button226 As Button
+    Friend WithEvents ToolStripSeparator25 As ToolStripSeparator
+    Friend WithEvents ToolStripLabel9 As ToolStripLabel
+    Friend WithEvents ToolStripLabel10 As ToolStripLabel
+    Friend WithEvents ToolStripButton7 As ToolStripButton
+    Friend WithEvents DashBoardPanel As FlowLayoutPanel
+    Friend WithEvents Panel35 As Panel
+    Friend WithEvents Panel12 As Panel
+    Friend WithEvents FlowLayoutPanel23 As FlowLayoutPanel
+    Friend WithEvents LinkLabel18 As LinkLabel
+    Friend WithEvents ComboBox6 As ComboBox
+    Friend WithEvents FlowLayoutPanel24 As FlowLayoutPanel
+    Friend WithEvents Label47 As Label
+    Friend WithEvents LinkLabel3 As LinkLabel
+    Friend WithEvents Label45 As Label
+    Friend WithEvents FlowLayoutPanel3 As FlowLayoutPanel
+    Friend WithEvents Panel45 As Panel
+    Friend WithEvents TableLayoutPanel2 As TableLayoutPanel
+    Friend WithEvents PDCemu As Label
+    Friend WithEvents LockoutThresholder As Label
+    Friend WithEvents LockOutTimeD As Label
+    Friend WithEvents MaxPw As Label
+    Friend WithEvents Label44 As Label
+    Friend WithEvents Label35 As Label
+    Friend WithEvents Label37 As Label
+    Friend WithEvents LinkLabel12 As LinkLabel
+    Friend WithEvents Panel46 As Panel
+    Friend WithEvents Label41 As Label
+    Friend WithEvents PictureBox14 As PictureBox
+    Friend WithEvents ToolStripSeparator12 As ToolStripSeparator
+    Friend WithEvents Label3 As Label
+    Friend WithEvents ToolTip2 As ToolTip
+    Friend WithEvents ToolStripCellMode As ToolStripMenuItem
+    Friend WithEvents ToolStripRowMode As ToolStripMenuItem
+    Friend WithEvents ToolStripColumnMode As ToolStripMenuItem
+    Friend WithEvents ToolStripWithHeader As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator18 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator26 As ToolStripSeparator
+    Friend WithEvents NoneToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TableLayoutPanel6 As TableLayoutPanel
+End Class
+End Namespace

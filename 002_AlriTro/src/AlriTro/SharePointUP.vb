@@ -1,0 +1,45 @@
+Imports Microsoft.SharePoint.Client
+Imports System.IO
+
+
+Namespace AlriTro
+    Public Class SharePointUP
+
+        Sub New()
+        End Sub
+
+        Public Sub UploadFile(ByVal SiteName As String, ByVal SourceFile As String, ByVal TargetUrl As String, ByVal Cfilename As String)
+            Try
+                Dim Cx As New Microsoft.SharePoint.Client.ClientContext(SiteName)
+                Dim MyWeb As Microsoft.SharePoint.Client.Web = Cx.Web
+                ' No separator is added, so TargetUrl must end with "/", e.g. "/Docs/" + "a.txt".
+                Dim TargetUrl__ As String = TargetUrl + Cfilename
+                Cx.Load(MyWeb)
+                ' Reaches the site before the source file is opened, so connection failures are
+                ' logged without touching the file.
+                Cx.ExecuteQuery()
+                Using fss As New System.IO.FileStream(SourceFile, FileMode.Open)
+                    ' True overwrites any existing file at that URL.
+                    Microsoft.SharePoint.Client.File.SaveBinaryDirect(Cx, TargetUrl__, fss, True)
+                End Using
+                FlowLogger.FlowThis(ResourceHost.ColumnNameTable.GetString(34196) & TargetUrl__)
+            Catch ex As Exception
+                ' Failures are only logged, never rethrown, so the caller cannot tell whether the
+                ' upload succeeded.
+                FlowLogger.FlowThis(ResourceHost.ColumnNameTable.GetString(34236) & ex.Message)
+            End Try
+        End Sub
+
+        Public Function GetFolderByServerRelativeUrl(serverRelativeUrl As String) As Microsoft.SharePoint.Client.Folder
+            Dim Cx As New Microsoft.SharePoint.Client.ClientContext(ResourceHost.ColumnNameTable.GetString(34276))
+            Dim MyWeb As Microsoft.SharePoint.Client.Web = Cx.Web
+            Dim FolderTest = MyWeb.GetFolderByServerRelativeUrl(serverRelativeUrl)
+            If Not FolderTest.ServerObjectIsNull.HasValue Then
+                Return Nothing
+            End If
+            Return FolderTest
+        End Function
+
+
+    End Class
+End Namespace
