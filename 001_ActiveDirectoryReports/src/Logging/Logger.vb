@@ -3,6 +3,10 @@ Public Class Logger
     Public Shared LogEntries As New List(Of String)
     Public Shared LastMessage As String
     ''' <summary>
+    ''' The dates a filter used: its filter part, the value, the label and the day offset from today.
+    ''' </summary>
+    Public Shared SureDates As New List(Of Tuple(Of String, String, String, Integer))
+    ''' <summary>
     ''' Any exception, including one thrown inside LogDetails, is caught here and recorded as its
     ''' own entry rather than reaching the caller.
     ''' </summary>
@@ -39,6 +43,9 @@ Public Class Logger
         Else
             LogEntries.Add(String.Format(CStr(DateTime.Now.ToString() & Resources2.StringTable.GetString(3968) & CallByName(item, Resources2.StringTable.GetString(660), CallType.Get))))
         End If
+    End Sub
+    Public Shared Sub AddSureDates(filterPart As String, value As String, label As String, dayOffset As Integer)
+        SureDates.Add(Tuple.Create(filterPart, value, label, dayOffset))
     End Sub
 End Class
 End Namespace
