@@ -4,7 +4,7 @@ Partial Public Class MainGridForm
 
     Delegate Sub TextCallback(text As String)
 
-    Private Sub PaintGridBackground(sender As Object, e As PaintEventArgs)
+    Private Sub PaintGridBackground(sender As Object, e As PaintEventArgs) Handles Me.Paint
 
         ' The colour is read from the MainUI grid on every paint, so these controls follow any
         ' later change to it.
