@@ -334,7 +334,7 @@ Partial Public Class AutoScheduler
     ''' <summary>
     ''' The lookup tables are filled before the view-mode branch, because both modes need them.
     ''' </summary>
-    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
 
         Me.WindowState = FormWindowState.Maximized
         FlowLayoutPanel1.Visible = False
@@ -395,16 +395,16 @@ Partial Public Class AutoScheduler
         LoadAllTasks()
 
 
-        If SettingsStore.GetSetting("QueryName", AppSettings.ConfigPath) IsNot Nothing Then
-            lblreportname.Text = SettingsStore.GetSetting("QueryName", AppSettings.ConfigPath)
+        If _configReader.GetSetting("QueryName", AppSettings.ConfigPath) IsNot Nothing Then
+            lblreportname.Text = _configReader.GetSetting("QueryName", AppSettings.ConfigPath)
 
         End If
-        If SettingsStore.GetSetting("SaveLocation", AppSettings.ConfigPath) IsNot Nothing Then
+        If _configReader.GetSetting("SaveLocation", AppSettings.ConfigPath) IsNot Nothing Then
             ' Only "true" in any letter case turns saving on; any other text turns it off. A
             ' missing key leaves the checkbox unchanged.
-            If (SettingsStore.GetSetting("SaveLocation", AppSettings.ConfigPath).ToLower() = "true") Then
+            If (_configReader.GetSetting("SaveLocation", AppSettings.ConfigPath).ToLower() = "true") Then
                 ChkSaveLocations.Checked = True
-                ChkEnableEmail.Checked = SettingsStore.GetSetting("SaveLocation", AppSettings.ConfigPath)
+                ChkEnableEmail.Checked = _configReader.GetSetting("SaveLocation", AppSettings.ConfigPath)
             Else
                 ChkSaveLocations.Checked = False
                 TableLayoutPanel2.Enabled = False
@@ -413,8 +413,8 @@ Partial Public Class AutoScheduler
 
         End If
 
-        If SettingsStore.GetSetting("Email", AppSettings.ConfigPath) IsNot Nothing Then
-            If (SettingsStore.GetSetting("Email", AppSettings.ConfigPath).ToLower() = "true") Then
+        If _configReader.GetSetting("Email", AppSettings.ConfigPath) IsNot Nothing Then
+            If (_configReader.GetSetting("Email", AppSettings.ConfigPath).ToLower() = "true") Then
                 ChkEnableEmail.Checked = True
             Else
                 ChkEnableEmail.Checked = False
@@ -563,20 +563,20 @@ Partial Public Class AutoScheduler
                         End If
 
 
-                        If (SettingsStore.GetSetting("Email", configFile) IsNot Nothing) Then
-                            arList(4) = SettingsStore.GetSetting("Email", configFile)
+                        If (_configReader.GetSetting("Email", configFile) IsNot Nothing) Then
+                            arList(4) = _configReader.GetSetting("Email", configFile)
                         Else
                             arList(4) = "False"
                         End If
 
-                        If (SettingsStore.GetSetting("SaveLocation", configFile) IsNot Nothing) Then
-                            arList(5) = SettingsStore.GetSetting("SaveLocation", configFile)
+                        If (_configReader.GetSetting("SaveLocation", configFile) IsNot Nothing) Then
+                            arList(5) = _configReader.GetSetting("SaveLocation", configFile)
                         Else
                             arList(5) = "False"
                         End If
 
-                        If (SettingsStore.GetSetting("UploadSP", configFile) IsNot Nothing) Then
-                            arList(6) = SettingsStore.GetSetting("UploadSP", configFile)
+                        If (_configReader.GetSetting("UploadSP", configFile) IsNot Nothing) Then
+                            arList(6) = _configReader.GetSetting("UploadSP", configFile)
                         Else
                             arList(6) = "False"
                         End If

@@ -2,6 +2,964 @@ Namespace AutomateScheduler
 Partial Class AutoScheduler
     Inherits System.Windows.Forms.Form
 
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me._components = New System.ComponentModel.Container()
+        Me.TabControl1 = New System.Windows.Forms.TabControl()
+        Me.TabTaskTrigger = New System.Windows.Forms.TabPage()
+        Me.PanelMainTask = New System.Windows.Forms.Panel()
+        Me.tableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
+        Me.ChbEnabled = New System.Windows.Forms.CheckBox()
+        Me.txttaskname = New System.Windows.Forms.TextBox()
+        Me.checkBoxOneTimeOnlyActive = New System.Windows.Forms.CheckBox()
+        Me.dateTimePickerStartDate = New System.Windows.Forms.DateTimePicker()
+        Me.labelStartDate = New System.Windows.Forms.Label()
+        Me.dateTimePickerTriggerTime = New System.Windows.Forms.DateTimePicker()
+        Me.tabControlMode = New System.Windows.Forms.TabControl()
+        Me.tabPageDaily = New System.Windows.Forms.TabPage()
+        Me.numericUpDownDaily = New System.Windows.Forms.NumericUpDown()
+        Me.tabPageWeekly = New System.Windows.Forms.TabPage()
+        Me.NumericweekUpDown = New System.Windows.Forms.NumericUpDown()
+        Me.checkedListBoxWeeklyDays = New System.Windows.Forms.CheckedListBox()
+        Me.tabPageMonthly = New System.Windows.Forms.TabPage()
+        Me.checkedListBoxMonthlyMonths = New System.Windows.Forms.CheckedListBox()
+        Me.tabControlMonthlyMode = New System.Windows.Forms.TabControl()
+        Me.tabPageMonthlyDayOfMonth = New System.Windows.Forms.TabPage()
+        Me.checkedListBoxMonthlyDays = New System.Windows.Forms.CheckedListBox()
+        Me.tabPageMonthlyWeekDay = New System.Windows.Forms.TabPage()
+        Me.checkedListBoxMonthlyWeekNumber = New System.Windows.Forms.CheckedListBox()
+        Me.checkedListBoxMonthlyWeekDay = New System.Windows.Forms.CheckedListBox()
+        Me.CheckBox2 = New System.Windows.Forms.CheckBox()
+        Me.ComboBox1 = New System.Windows.Forms.ComboBox()
+        Me.labelOneTimeOnlyTag = New System.Windows.Forms.Label()
+        Me.ComboBox2 = New System.Windows.Forms.ComboBox()
+        Me.ChkExpire = New System.Windows.Forms.CheckBox()
+        Me.dateTimePickerEndDate = New System.Windows.Forms.DateTimePicker()
+        Me.TabEmail = New System.Windows.Forms.TabPage()
+        Me.PanelMainEmail = New System.Windows.Forms.Panel()
+        Me.tableLayoutPanel3 = New System.Windows.Forms.TableLayoutPanel()
+        Me.ChkEnableEmail = New System.Windows.Forms.CheckBox()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.lblSMTPconfigured = New System.Windows.Forms.Label()
+        Me.BtnCustTemp = New System.Windows.Forms.Button()
+        Me.TxbFrom = New System.Windows.Forms.TextBox()
+        Me.TxbTo = New System.Windows.Forms.TextBox()
+        Me.TxbSubject = New System.Windows.Forms.TextBox()
+        Me.RTxbMessage = New System.Windows.Forms.RichTextBox()
+        Me.ChkAttachment = New System.Windows.Forms.CheckBox()
+        Me.ChkNotifylink = New System.Windows.Forms.CheckBox()
+        Me.ChkEmbedHtml = New System.Windows.Forms.CheckBox()
+        Me.RadioClearTxt = New System.Windows.Forms.RadioButton()
+        Me.RadioHtml = New System.Windows.Forms.RadioButton()
+        Me.panel14 = New System.Windows.Forms.Panel()
+        Me.PicBlue = New System.Windows.Forms.PictureBox()
+        Me.RadioButton1 = New System.Windows.Forms.RadioButton()
+        Me.PicGrey = New System.Windows.Forms.PictureBox()
+        Me.RadioButton2 = New System.Windows.Forms.RadioButton()
+        Me.lblmimic = New System.Windows.Forms.Label()
+        Me.TabSaveLocation = New System.Windows.Forms.TabPage()
+        Me.PanelMainLocation = New System.Windows.Forms.Panel()
+        Me.tableLayoutPanel2 = New System.Windows.Forms.TableLayoutPanel()
+        Me.ChkSaveLocations = New System.Windows.Forms.CheckBox()
+        Me.ChkSaveLocal = New System.Windows.Forms.CheckBox()
+        Me.TxbLocalPath = New System.Windows.Forms.TextBox()
+        Me.BtnLocalBrowse = New System.Windows.Forms.Button()
+        Me.ChkRemoteSave = New System.Windows.Forms.CheckBox()
+        Me.pnlremotesave = New System.Windows.Forms.Panel()
+        Me.TxbRemotePath = New System.Windows.Forms.TextBox()
+        Me.BtnSetRemotePath = New System.Windows.Forms.Button()
+        Me.ChkSharePoint = New System.Windows.Forms.CheckBox()
+        Me.pnlsp = New System.Windows.Forms.Panel()
+        Me.TxbSharepoint = New System.Windows.Forms.TextBox()
+        Me.TxbSpPath = New System.Windows.Forms.TextBox()
+        Me.BtnSetSP = New System.Windows.Forms.Button()
+        Me.TabTaskList = New System.Windows.Forms.TabPage()
+        Me.ListView1 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader7 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader3 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader4 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader5 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader6 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader8 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader9 = New System.Windows.Forms.ColumnHeader()
+        Me.columnHeader10 = New System.Windows.Forms.ColumnHeader()
+        Me.FlowLayoutPanel8 = New System.Windows.Forms.FlowLayoutPanel()
+        Me.BtnRefresh = New System.Windows.Forms.Button()
+        Me.BtnEditSelectedTask = New System.Windows.Forms.Button()
+        Me.BtnRunSelected = New System.Windows.Forms.Button()
+        Me.BtnRemoveTask = New System.Windows.Forms.Button()
+        Me.BtnEnableTask = New System.Windows.Forms.Button()
+        Me.BtnDisable = New System.Windows.Forms.Button()
+        Me.BtnAccount = New System.Windows.Forms.Button()
+        Me.BtnViewLog = New System.Windows.Forms.Button()
+        Me.StatusLayoutPanel = New System.Windows.Forms.TableLayoutPanel()
+        Me.FlowTrigger = New System.Windows.Forms.FlowLayoutPanel()
+        Me.LinkTrigger = New System.Windows.Forms.LinkLabel()
+        Me.lbltype = New System.Windows.Forms.Label()
+        Me.lblenabled = New System.Windows.Forms.Label()
+        Me.lblexpires = New System.Windows.Forms.Label()
+        Me.FlowEmail = New System.Windows.Forms.FlowLayoutPanel()
+        Me.LinkEmail = New System.Windows.Forms.LinkLabel()
+        Me.lblsmtp = New System.Windows.Forms.Label()
+        Me.lblatt = New System.Windows.Forms.Label()
+        Me.lblembed = New System.Windows.Forms.Label()
+        Me.FlowLocation = New System.Windows.Forms.FlowLayoutPanel()
+        Me.LinkFile = New System.Windows.Forms.LinkLabel()
+        Me.lbllocal = New System.Windows.Forms.Label()
+        Me.lblremote = New System.Windows.Forms.Label()
+        Me.lblsp = New System.Windows.Forms.Label()
+        Me.FileFormatPanel = New System.Windows.Forms.TableLayoutPanel()
+        Me.LinkFileFormat = New System.Windows.Forms.LinkLabel()
+        Me.lblExtName = New System.Windows.Forms.Label()
+        Me.LinkViewTargets = New System.Windows.Forms.LinkLabel()
+        Me.LinkViewColumns = New System.Windows.Forms.LinkLabel()
+        Me.LinkViewFilters = New System.Windows.Forms.LinkLabel()
+        Me.TableLayoutPanel4 = New System.Windows.Forms.TableLayoutPanel()
+        Me.pictureBox8 = New System.Windows.Forms.PictureBox()
+        Me.LinkTaskList = New System.Windows.Forms.LinkLabel()
+        Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
+        Me.lblreportname = New System.Windows.Forms.Label()
+        Me.BtnScheduleTask = New System.Windows.Forms.Button()
+        Me.ContexFileFormat = New System.Windows.Forms.ContextMenuStrip(Me._components)
+        Me.ToolStripMenuExcel = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuCsv = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuHtml = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuText = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me._components)
+        Me.ToolStripEdit = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripRefresh = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripRun = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripStop = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripEnable = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripDisable = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripDelete = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SuspendLayout()
+        '
+        'TabControl1
+        '
+        Me.TabControl1.Location = New System.Drawing.Point(204, 36)
+        Me.TabControl1.Size = New System.Drawing.Size(790, 560)
+        Me.TabControl1.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right
+        Me.TabControl1.Name = "TabControl1"
+        Me.TabControl1.Controls.AddRange(New System.Windows.Forms.Control() {Me.TabTaskTrigger, Me.TabEmail, Me.TabSaveLocation, Me.TabTaskList})
+        '
+        'TabTaskTrigger
+        '
+        Me.TabTaskTrigger.Text = "Trigger"
+        Me.TabTaskTrigger.Name = "TabTaskTrigger"
+        Me.TabTaskTrigger.Controls.AddRange(New System.Windows.Forms.Control() {Me.PanelMainTask})
+        '
+        'PanelMainTask
+        '
+        Me.PanelMainTask.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PanelMainTask.AutoScroll = True
+        Me.PanelMainTask.Name = "PanelMainTask"
+        Me.PanelMainTask.Controls.AddRange(New System.Windows.Forms.Control() {Me.tableLayoutPanel1})
+        '
+        'tableLayoutPanel1
+        '
+        Me.tableLayoutPanel1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.tableLayoutPanel1.AutoSize = True
+        Me.tableLayoutPanel1.ColumnCount = 1
+        Me.tableLayoutPanel1.Name = "tableLayoutPanel1"
+        Me.tableLayoutPanel1.Controls.AddRange(New System.Windows.Forms.Control() {Me.ChbEnabled, Me.txttaskname, Me.checkBoxOneTimeOnlyActive, Me.dateTimePickerStartDate, Me.labelStartDate, Me.dateTimePickerTriggerTime, Me.tabControlMode, Me.CheckBox2, Me.ComboBox1, Me.labelOneTimeOnlyTag, Me.ComboBox2, Me.ChkExpire, Me.dateTimePickerEndDate})
+        '
+        'ChbEnabled
+        '
+        Me.ChbEnabled.Text = "Enable Daily Task"
+        Me.ChbEnabled.AutoSize = True
+        Me.ChbEnabled.Name = "ChbEnabled"
+        '
+        'txttaskname
+        '
+        Me.txttaskname.Width = 300
+        Me.txttaskname.Name = "txttaskname"
+        '
+        'checkBoxOneTimeOnlyActive
+        '
+        Me.checkBoxOneTimeOnlyActive.Text = "One time only"
+        Me.checkBoxOneTimeOnlyActive.AutoSize = True
+        Me.checkBoxOneTimeOnlyActive.Name = "checkBoxOneTimeOnlyActive"
+        '
+        'dateTimePickerStartDate
+        '
+        Me.dateTimePickerStartDate.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.dateTimePickerStartDate.Name = "dateTimePickerStartDate"
+        '
+        'labelStartDate
+        '
+        Me.labelStartDate.Text = "Start time"
+        Me.labelStartDate.AutoSize = True
+        Me.labelStartDate.Name = "labelStartDate"
+        '
+        'dateTimePickerTriggerTime
+        '
+        Me.dateTimePickerTriggerTime.Format = System.Windows.Forms.DateTimePickerFormat.Time
+        Me.dateTimePickerTriggerTime.ShowUpDown = True
+        Me.dateTimePickerTriggerTime.Name = "dateTimePickerTriggerTime"
+        '
+        'tabControlMode
+        '
+        Me.tabControlMode.Size = New System.Drawing.Size(420, 260)
+        Me.tabControlMode.Name = "tabControlMode"
+        Me.tabControlMode.Controls.AddRange(New System.Windows.Forms.Control() {Me.tabPageDaily, Me.tabPageWeekly, Me.tabPageMonthly})
+        '
+        'tabPageDaily
+        '
+        Me.tabPageDaily.Text = "Daily"
+        Me.tabPageDaily.Name = "tabPageDaily"
+        Me.tabPageDaily.Controls.AddRange(New System.Windows.Forms.Control() {Me.numericUpDownDaily})
+        '
+        'numericUpDownDaily
+        '
+        Me.numericUpDownDaily.Minimum = 1
+        Me.numericUpDownDaily.Maximum = 365
+        Me.numericUpDownDaily.Location = New System.Drawing.Point(12, 12)
+        Me.numericUpDownDaily.Name = "numericUpDownDaily"
+        '
+        'tabPageWeekly
+        '
+        Me.tabPageWeekly.Text = "Weekly"
+        Me.tabPageWeekly.Name = "tabPageWeekly"
+        Me.tabPageWeekly.Controls.AddRange(New System.Windows.Forms.Control() {Me.NumericweekUpDown, Me.checkedListBoxWeeklyDays})
+        '
+        'NumericweekUpDown
+        '
+        Me.NumericweekUpDown.Minimum = 1
+        Me.NumericweekUpDown.Maximum = 52
+        Me.NumericweekUpDown.Location = New System.Drawing.Point(12, 12)
+        Me.NumericweekUpDown.Name = "NumericweekUpDown"
+        '
+        'checkedListBoxWeeklyDays
+        '
+        Me.checkedListBoxWeeklyDays.CheckOnClick = True
+        Me.checkedListBoxWeeklyDays.Location = New System.Drawing.Point(12, 44)
+        Me.checkedListBoxWeeklyDays.Size = New System.Drawing.Size(160, 120)
+        Me.checkedListBoxWeeklyDays.Items.AddRange(New Object() {"Sunday", "Monday", "Tuesday", "Wednesday", "Thursday", "Friday", "Saturday"})
+        Me.checkedListBoxWeeklyDays.Name = "checkedListBoxWeeklyDays"
+        '
+        'tabPageMonthly
+        '
+        Me.tabPageMonthly.Text = "Monthly"
+        Me.tabPageMonthly.Name = "tabPageMonthly"
+        Me.tabPageMonthly.Controls.AddRange(New System.Windows.Forms.Control() {Me.checkedListBoxMonthlyMonths, Me.tabControlMonthlyMode})
+        '
+        'checkedListBoxMonthlyMonths
+        '
+        Me.checkedListBoxMonthlyMonths.CheckOnClick = True
+        Me.checkedListBoxMonthlyMonths.Location = New System.Drawing.Point(6, 6)
+        Me.checkedListBoxMonthlyMonths.Size = New System.Drawing.Size(120, 200)
+        Me.checkedListBoxMonthlyMonths.Items.AddRange(New Object() {"January", "February", "March", "April", "May", "June", "July", "August", "September", "October", "November", "December"})
+        Me.checkedListBoxMonthlyMonths.Name = "checkedListBoxMonthlyMonths"
+        '
+        'tabControlMonthlyMode
+        '
+        Me.tabControlMonthlyMode.Location = New System.Drawing.Point(132, 6)
+        Me.tabControlMonthlyMode.Size = New System.Drawing.Size(270, 210)
+        Me.tabControlMonthlyMode.Name = "tabControlMonthlyMode"
+        Me.tabControlMonthlyMode.Controls.AddRange(New System.Windows.Forms.Control() {Me.tabPageMonthlyDayOfMonth, Me.tabPageMonthlyWeekDay})
+        '
+        'tabPageMonthlyDayOfMonth
+        '
+        Me.tabPageMonthlyDayOfMonth.Text = "Days"
+        Me.tabPageMonthlyDayOfMonth.Name = "tabPageMonthlyDayOfMonth"
+        Me.tabPageMonthlyDayOfMonth.Controls.AddRange(New System.Windows.Forms.Control() {Me.checkedListBoxMonthlyDays})
+        '
+        'checkedListBoxMonthlyDays
+        '
+        Me.checkedListBoxMonthlyDays.CheckOnClick = True
+        Me.checkedListBoxMonthlyDays.MultiColumn = True
+        Me.checkedListBoxMonthlyDays.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.checkedListBoxMonthlyDays.Items.AddRange(New Object() {"1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11", "12", "13", "14", "15", "16", "17", "18", "19", "20", "21", "22", "23", "24", "25", "26", "27", "28", "29", "30", "31", "Last Day"})
+        Me.checkedListBoxMonthlyDays.Name = "checkedListBoxMonthlyDays"
+        '
+        'tabPageMonthlyWeekDay
+        '
+        Me.tabPageMonthlyWeekDay.Text = "On"
+        Me.tabPageMonthlyWeekDay.Name = "tabPageMonthlyWeekDay"
+        Me.tabPageMonthlyWeekDay.Controls.AddRange(New System.Windows.Forms.Control() {Me.checkedListBoxMonthlyWeekNumber, Me.checkedListBoxMonthlyWeekDay})
+        '
+        'checkedListBoxMonthlyWeekNumber
+        '
+        Me.checkedListBoxMonthlyWeekNumber.CheckOnClick = True
+        Me.checkedListBoxMonthlyWeekNumber.Location = New System.Drawing.Point(6, 6)
+        Me.checkedListBoxMonthlyWeekNumber.Size = New System.Drawing.Size(110, 160)
+        Me.checkedListBoxMonthlyWeekNumber.Items.AddRange(New Object() {"First", "Second", "Third", "Fourth", "Last"})
+        Me.checkedListBoxMonthlyWeekNumber.Name = "checkedListBoxMonthlyWeekNumber"
+        '
+        'checkedListBoxMonthlyWeekDay
+        '
+        Me.checkedListBoxMonthlyWeekDay.CheckOnClick = True
+        Me.checkedListBoxMonthlyWeekDay.Location = New System.Drawing.Point(122, 6)
+        Me.checkedListBoxMonthlyWeekDay.Size = New System.Drawing.Size(130, 160)
+        Me.checkedListBoxMonthlyWeekDay.Items.AddRange(New Object() {"Sunday", "Monday", "Tuesday", "Wednesday", "Thursday", "Friday", "Saturday"})
+        Me.checkedListBoxMonthlyWeekDay.Name = "checkedListBoxMonthlyWeekDay"
+        '
+        'CheckBox2
+        '
+        Me.CheckBox2.Text = "Repeat task every"
+        Me.CheckBox2.AutoSize = True
+        Me.CheckBox2.Name = "CheckBox2"
+        '
+        'ComboBox1
+        '
+        Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox1.Items.AddRange(New Object() {"1 min", "5 min", "10 min", "15 min", "30 min", "45 min", "1 hour"})
+        Me.ComboBox1.Name = "ComboBox1"
+        '
+        'labelOneTimeOnlyTag
+        '
+        Me.labelOneTimeOnlyTag.Text = "for a duration of"
+        Me.labelOneTimeOnlyTag.AutoSize = True
+        Me.labelOneTimeOnlyTag.Name = "labelOneTimeOnlyTag"
+        '
+        'ComboBox2
+        '
+        Me.ComboBox2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox2.Items.AddRange(New Object() {"Indefinitely", "15 min", "30 min", "45 min", "1 hour", "1 day"})
+        Me.ComboBox2.Name = "ComboBox2"
+        '
+        'ChkExpire
+        '
+        Me.ChkExpire.Text = "Expire"
+        Me.ChkExpire.AutoSize = True
+        Me.ChkExpire.Name = "ChkExpire"
+        '
+        'dateTimePickerEndDate
+        '
+        Me.dateTimePickerEndDate.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.dateTimePickerEndDate.Name = "dateTimePickerEndDate"
+        '
+        'TabEmail
+        '
+        Me.TabEmail.Text = "E-mail"
+        Me.TabEmail.Name = "TabEmail"
+        Me.TabEmail.Controls.AddRange(New System.Windows.Forms.Control() {Me.PanelMainEmail})
+        '
+        'PanelMainEmail
+        '
+        Me.PanelMainEmail.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PanelMainEmail.AutoScroll = True
+        Me.PanelMainEmail.Name = "PanelMainEmail"
+        Me.PanelMainEmail.Controls.AddRange(New System.Windows.Forms.Control() {Me.tableLayoutPanel3, Me.ChkEnableEmail})
+        '
+        'tableLayoutPanel3
+        '
+        Me.tableLayoutPanel3.Dock = System.Windows.Forms.DockStyle.Top
+        Me.tableLayoutPanel3.AutoSize = True
+        Me.tableLayoutPanel3.ColumnCount = 1
+        Me.tableLayoutPanel3.Enabled = False
+        Me.tableLayoutPanel3.Name = "tableLayoutPanel3"
+        Me.tableLayoutPanel3.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label11, Me.lblSMTPconfigured, Me.BtnCustTemp, Me.TxbFrom, Me.TxbTo, Me.TxbSubject, Me.RTxbMessage, Me.ChkAttachment, Me.ChkNotifylink, Me.ChkEmbedHtml, Me.RadioClearTxt, Me.RadioHtml, Me.panel14, Me.lblmimic})
+        '
+        'ChkEnableEmail
+        '
+        Me.ChkEnableEmail.Text = "Send the report by e-mail"
+        Me.ChkEnableEmail.Dock = System.Windows.Forms.DockStyle.Top
+        Me.ChkEnableEmail.Name = "ChkEnableEmail"
+        '
+        'Label11
+        '
+        Me.Label11.Text = "SMTP configured"
+        Me.Label11.AutoSize = True
+        Me.Label11.Name = "Label11"
+        '
+        'lblSMTPconfigured
+        '
+        Me.lblSMTPconfigured.Text = "No"
+        Me.lblSMTPconfigured.AutoSize = True
+        Me.lblSMTPconfigured.Name = "lblSMTPconfigured"
+        '
+        'BtnCustTemp
+        '
+        Me.BtnCustTemp.Text = "SMTP settings"
+        Me.BtnCustTemp.AutoSize = True
+        Me.BtnCustTemp.Name = "BtnCustTemp"
+        '
+        'TxbFrom
+        '
+        Me.TxbFrom.Width = 300
+        Me.TxbFrom.Name = "TxbFrom"
+        '
+        'TxbTo
+        '
+        Me.TxbTo.Width = 300
+        Me.TxbTo.Name = "TxbTo"
+        '
+        'TxbSubject
+        '
+        Me.TxbSubject.Width = 300
+        Me.TxbSubject.Name = "TxbSubject"
+        '
+        'RTxbMessage
+        '
+        Me.RTxbMessage.Size = New System.Drawing.Size(300, 90)
+        Me.RTxbMessage.Name = "RTxbMessage"
+        '
+        'ChkAttachment
+        '
+        Me.ChkAttachment.Text = "Attach the report"
+        Me.ChkAttachment.AutoSize = True
+        Me.ChkAttachment.Name = "ChkAttachment"
+        '
+        'ChkNotifylink
+        '
+        Me.ChkNotifylink.Text = "Send the saved locations"
+        Me.ChkNotifylink.AutoSize = True
+        Me.ChkNotifylink.Name = "ChkNotifylink"
+        '
+        'ChkEmbedHtml
+        '
+        Me.ChkEmbedHtml.Text = "Embed the table in the message"
+        Me.ChkEmbedHtml.AutoSize = True
+        Me.ChkEmbedHtml.Name = "ChkEmbedHtml"
+        '
+        'RadioClearTxt
+        '
+        Me.RadioClearTxt.Text = "Clear text"
+        Me.RadioClearTxt.AutoSize = True
+        Me.RadioClearTxt.Name = "RadioClearTxt"
+        '
+        'RadioHtml
+        '
+        Me.RadioHtml.Text = "HTML"
+        Me.RadioHtml.AutoSize = True
+        Me.RadioHtml.Name = "RadioHtml"
+        '
+        'panel14
+        '
+        Me.panel14.Size = New System.Drawing.Size(300, 40)
+        Me.panel14.Enabled = False
+        Me.panel14.Name = "panel14"
+        Me.panel14.Controls.AddRange(New System.Windows.Forms.Control() {Me.PicBlue, Me.RadioButton1, Me.PicGrey, Me.RadioButton2})
+        '
+        'PicBlue
+        '
+        Me.PicBlue.BackColor = System.Drawing.Color.SteelBlue
+        Me.PicBlue.Location = New System.Drawing.Point(0, 8)
+        Me.PicBlue.Size = New System.Drawing.Size(24, 24)
+        Me.PicBlue.Name = "PicBlue"
+        '
+        'RadioButton1
+        '
+        Me.RadioButton1.Text = "Blue table"
+        Me.RadioButton1.Location = New System.Drawing.Point(30, 10)
+        Me.RadioButton1.AutoSize = True
+        Me.RadioButton1.Name = "RadioButton1"
+        '
+        'PicGrey
+        '
+        Me.PicGrey.BackColor = System.Drawing.Color.Gray
+        Me.PicGrey.Location = New System.Drawing.Point(140, 8)
+        Me.PicGrey.Size = New System.Drawing.Size(24, 24)
+        Me.PicGrey.Name = "PicGrey"
+        '
+        'RadioButton2
+        '
+        Me.RadioButton2.Text = "Grey table"
+        Me.RadioButton2.Location = New System.Drawing.Point(170, 10)
+        Me.RadioButton2.AutoSize = True
+        Me.RadioButton2.Name = "RadioButton2"
+        '
+        'lblmimic
+        '
+        Me.lblmimic.Visible = False
+        Me.lblmimic.AutoSize = True
+        Me.lblmimic.Name = "lblmimic"
+        '
+        'TabSaveLocation
+        '
+        Me.TabSaveLocation.Text = "Save location"
+        Me.TabSaveLocation.Name = "TabSaveLocation"
+        Me.TabSaveLocation.Controls.AddRange(New System.Windows.Forms.Control() {Me.PanelMainLocation})
+        '
+        'PanelMainLocation
+        '
+        Me.PanelMainLocation.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PanelMainLocation.AutoScroll = True
+        Me.PanelMainLocation.Name = "PanelMainLocation"
+        Me.PanelMainLocation.Controls.AddRange(New System.Windows.Forms.Control() {Me.tableLayoutPanel2, Me.ChkSaveLocations})
+        '
+        'tableLayoutPanel2
+        '
+        Me.tableLayoutPanel2.Dock = System.Windows.Forms.DockStyle.Top
+        Me.tableLayoutPanel2.AutoSize = True
+        Me.tableLayoutPanel2.ColumnCount = 1
+        Me.tableLayoutPanel2.Enabled = False
+        Me.tableLayoutPanel2.Name = "tableLayoutPanel2"
+        Me.tableLayoutPanel2.Controls.AddRange(New System.Windows.Forms.Control() {Me.ChkSaveLocal, Me.TxbLocalPath, Me.BtnLocalBrowse, Me.ChkRemoteSave, Me.pnlremotesave, Me.ChkSharePoint, Me.pnlsp})
+        '
+        'ChkSaveLocations
+        '
+        Me.ChkSaveLocations.Text = "Save the report"
+        Me.ChkSaveLocations.Dock = System.Windows.Forms.DockStyle.Top
+        Me.ChkSaveLocations.Name = "ChkSaveLocations"
+        '
+        'ChkSaveLocal
+        '
+        Me.ChkSaveLocal.Text = "Local folder"
+        Me.ChkSaveLocal.AutoSize = True
+        Me.ChkSaveLocal.Name = "ChkSaveLocal"
+        '
+        'TxbLocalPath
+        '
+        Me.TxbLocalPath.Width = 300
+        Me.TxbLocalPath.Name = "TxbLocalPath"
+        '
+        'BtnLocalBrowse
+        '
+        Me.BtnLocalBrowse.Text = "Browse"
+        Me.BtnLocalBrowse.Enabled = False
+        Me.BtnLocalBrowse.Name = "BtnLocalBrowse"
+        '
+        'ChkRemoteSave
+        '
+        Me.ChkRemoteSave.Text = "Network share"
+        Me.ChkRemoteSave.AutoSize = True
+        Me.ChkRemoteSave.Name = "ChkRemoteSave"
+        '
+        'pnlremotesave
+        '
+        Me.pnlremotesave.Size = New System.Drawing.Size(400, 30)
+        Me.pnlremotesave.Enabled = False
+        Me.pnlremotesave.Name = "pnlremotesave"
+        Me.pnlremotesave.Controls.AddRange(New System.Windows.Forms.Control() {Me.TxbRemotePath, Me.BtnSetRemotePath})
+        '
+        'TxbRemotePath
+        '
+        Me.TxbRemotePath.Width = 300
+        Me.TxbRemotePath.Name = "TxbRemotePath"
+        '
+        'BtnSetRemotePath
+        '
+        Me.BtnSetRemotePath.Text = "Browse"
+        Me.BtnSetRemotePath.Location = New System.Drawing.Point(306, 0)
+        Me.BtnSetRemotePath.Name = "BtnSetRemotePath"
+        '
+        'ChkSharePoint
+        '
+        Me.ChkSharePoint.Text = "SharePoint"
+        Me.ChkSharePoint.AutoSize = True
+        Me.ChkSharePoint.Name = "ChkSharePoint"
+        '
+        'pnlsp
+        '
+        Me.pnlsp.Size = New System.Drawing.Size(400, 60)
+        Me.pnlsp.Enabled = False
+        Me.pnlsp.Name = "pnlsp"
+        Me.pnlsp.Controls.AddRange(New System.Windows.Forms.Control() {Me.TxbSharepoint, Me.TxbSpPath, Me.BtnSetSP})
+        '
+        'TxbSharepoint
+        '
+        Me.TxbSharepoint.Width = 300
+        Me.TxbSharepoint.Name = "TxbSharepoint"
+        '
+        'TxbSpPath
+        '
+        Me.TxbSpPath.Width = 300
+        Me.TxbSpPath.Location = New System.Drawing.Point(0, 28)
+        Me.TxbSpPath.Name = "TxbSpPath"
+        '
+        'BtnSetSP
+        '
+        Me.BtnSetSP.Text = "Set"
+        Me.BtnSetSP.Location = New System.Drawing.Point(306, 0)
+        Me.BtnSetSP.Name = "BtnSetSP"
+        '
+        'TabTaskList
+        '
+        Me.TabTaskList.Text = "Scheduled tasks"
+        Me.TabTaskList.Name = "TabTaskList"
+        Me.TabTaskList.Controls.AddRange(New System.Windows.Forms.Control() {Me.ListView1, Me.FlowLayoutPanel8})
+        '
+        'ListView1
+        '
+        Me.ListView1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ListView1.View = System.Windows.Forms.View.Details
+        Me.ListView1.FullRowSelect = True
+        Me.ListView1.MultiSelect = False
+        Me.ListView1.HideSelection = False
+        Me.ListView1.ContextMenuStrip = Me.ContextMenuStrip1
+        Me.ListView1.Name = "ListView1"
+        Me.ListView1.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader7, Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader4, Me.ColumnHeader5, Me.ColumnHeader6, Me.ColumnHeader8, Me.ColumnHeader9, Me.columnHeader10})
+        '
+        'ColumnHeader1
+        '
+        Me.ColumnHeader1.Text = "Name"
+        Me.ColumnHeader1.Width = 120
+        Me.ColumnHeader1.Name = "ColumnHeader1"
+        '
+        'ColumnHeader7
+        '
+        Me.ColumnHeader7.Text = "Status"
+        Me.ColumnHeader7.Width = 120
+        Me.ColumnHeader7.Name = "ColumnHeader7"
+        '
+        'ColumnHeader2
+        '
+        Me.ColumnHeader2.Text = "Description"
+        Me.ColumnHeader2.Width = 120
+        Me.ColumnHeader2.Name = "ColumnHeader2"
+        '
+        'ColumnHeader3
+        '
+        Me.ColumnHeader3.Text = "Trigger"
+        Me.ColumnHeader3.Width = 120
+        Me.ColumnHeader3.Name = "ColumnHeader3"
+        '
+        'ColumnHeader4
+        '
+        Me.ColumnHeader4.Text = "E-mail"
+        Me.ColumnHeader4.Width = 120
+        Me.ColumnHeader4.Name = "ColumnHeader4"
+        '
+        'ColumnHeader5
+        '
+        Me.ColumnHeader5.Text = "Save location"
+        Me.ColumnHeader5.Width = 120
+        Me.ColumnHeader5.Name = "ColumnHeader5"
+        '
+        'ColumnHeader6
+        '
+        Me.ColumnHeader6.Text = "Upload SP"
+        Me.ColumnHeader6.Width = 120
+        Me.ColumnHeader6.Name = "ColumnHeader6"
+        '
+        'ColumnHeader8
+        '
+        Me.ColumnHeader8.Text = "Last run"
+        Me.ColumnHeader8.Width = 120
+        Me.ColumnHeader8.Name = "ColumnHeader8"
+        '
+        'ColumnHeader9
+        '
+        Me.ColumnHeader9.Text = "Next run"
+        Me.ColumnHeader9.Width = 120
+        Me.ColumnHeader9.Name = "ColumnHeader9"
+        '
+        'columnHeader10
+        '
+        Me.columnHeader10.Text = "Run as"
+        Me.columnHeader10.Width = 120
+        Me.columnHeader10.Name = "columnHeader10"
+        '
+        'FlowLayoutPanel8
+        '
+        Me.FlowLayoutPanel8.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.FlowLayoutPanel8.AutoSize = True
+        Me.FlowLayoutPanel8.Name = "FlowLayoutPanel8"
+        Me.FlowLayoutPanel8.Controls.AddRange(New System.Windows.Forms.Control() {Me.BtnRefresh, Me.BtnEditSelectedTask, Me.BtnRunSelected, Me.BtnRemoveTask, Me.BtnEnableTask, Me.BtnDisable, Me.BtnAccount, Me.BtnViewLog})
+        '
+        'BtnRefresh
+        '
+        Me.BtnRefresh.Text = "Refresh"
+        Me.BtnRefresh.AutoSize = True
+        Me.BtnRefresh.Name = "BtnRefresh"
+        '
+        'BtnEditSelectedTask
+        '
+        Me.BtnEditSelectedTask.Text = "Edit"
+        Me.BtnEditSelectedTask.AutoSize = True
+        Me.BtnEditSelectedTask.Name = "BtnEditSelectedTask"
+        '
+        'BtnRunSelected
+        '
+        Me.BtnRunSelected.Text = "Run"
+        Me.BtnRunSelected.AutoSize = True
+        Me.BtnRunSelected.Name = "BtnRunSelected"
+        '
+        'BtnRemoveTask
+        '
+        Me.BtnRemoveTask.Text = "Remove"
+        Me.BtnRemoveTask.AutoSize = True
+        Me.BtnRemoveTask.Name = "BtnRemoveTask"
+        '
+        'BtnEnableTask
+        '
+        Me.BtnEnableTask.Text = "Enable"
+        Me.BtnEnableTask.AutoSize = True
+        Me.BtnEnableTask.Name = "BtnEnableTask"
+        '
+        'BtnDisable
+        '
+        Me.BtnDisable.Text = "Disable"
+        Me.BtnDisable.AutoSize = True
+        Me.BtnDisable.Name = "BtnDisable"
+        '
+        'BtnAccount
+        '
+        Me.BtnAccount.Text = "Run as account"
+        Me.BtnAccount.AutoSize = True
+        Me.BtnAccount.Name = "BtnAccount"
+        '
+        'BtnViewLog
+        '
+        Me.BtnViewLog.Text = "View log"
+        Me.BtnViewLog.AutoSize = True
+        Me.BtnViewLog.Name = "BtnViewLog"
+        '
+        'StatusLayoutPanel
+        '
+        Me.StatusLayoutPanel.Dock = System.Windows.Forms.DockStyle.Left
+        Me.StatusLayoutPanel.Width = 200
+        Me.StatusLayoutPanel.ColumnCount = 1
+        Me.StatusLayoutPanel.Name = "StatusLayoutPanel"
+        Me.StatusLayoutPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.FlowTrigger, Me.FlowEmail, Me.FlowLocation, Me.FileFormatPanel, Me.LinkViewTargets, Me.LinkViewColumns, Me.LinkViewFilters, Me.TableLayoutPanel4})
+        '
+        'FlowTrigger
+        '
+        Me.FlowTrigger.AutoSize = True
+        Me.FlowTrigger.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
+        Me.FlowTrigger.Name = "FlowTrigger"
+        Me.FlowTrigger.Controls.AddRange(New System.Windows.Forms.Control() {Me.LinkTrigger, Me.lbltype, Me.lblenabled, Me.lblexpires})
+        '
+        'LinkTrigger
+        '
+        Me.LinkTrigger.Text = "Trigger"
+        Me.LinkTrigger.AutoSize = True
+        Me.LinkTrigger.Name = "LinkTrigger"
+        '
+        'lbltype
+        '
+        Me.lbltype.Text = "Daily"
+        Me.lbltype.AutoSize = True
+        Me.lbltype.Name = "lbltype"
+        '
+        'lblenabled
+        '
+        Me.lblenabled.Text = "No"
+        Me.lblenabled.AutoSize = True
+        Me.lblenabled.Name = "lblenabled"
+        '
+        'lblexpires
+        '
+        Me.lblexpires.Text = "No"
+        Me.lblexpires.AutoSize = True
+        Me.lblexpires.Name = "lblexpires"
+        '
+        'FlowEmail
+        '
+        Me.FlowEmail.AutoSize = True
+        Me.FlowEmail.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
+        Me.FlowEmail.Name = "FlowEmail"
+        Me.FlowEmail.Controls.AddRange(New System.Windows.Forms.Control() {Me.LinkEmail, Me.lblsmtp, Me.lblatt, Me.lblembed})
+        '
+        'LinkEmail
+        '
+        Me.LinkEmail.Text = "E-mail"
+        Me.LinkEmail.AutoSize = True
+        Me.LinkEmail.Name = "LinkEmail"
+        '
+        'lblsmtp
+        '
+        Me.lblsmtp.Text = "No"
+        Me.lblsmtp.AutoSize = True
+        Me.lblsmtp.Name = "lblsmtp"
+        '
+        'lblatt
+        '
+        Me.lblatt.Text = "No"
+        Me.lblatt.AutoSize = True
+        Me.lblatt.Name = "lblatt"
+        '
+        'lblembed
+        '
+        Me.lblembed.Text = "No"
+        Me.lblembed.AutoSize = True
+        Me.lblembed.Name = "lblembed"
+        '
+        'FlowLocation
+        '
+        Me.FlowLocation.AutoSize = True
+        Me.FlowLocation.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
+        Me.FlowLocation.Name = "FlowLocation"
+        Me.FlowLocation.Controls.AddRange(New System.Windows.Forms.Control() {Me.LinkFile, Me.lbllocal, Me.lblremote, Me.lblsp})
+        '
+        'LinkFile
+        '
+        Me.LinkFile.Text = "Save location"
+        Me.LinkFile.AutoSize = True
+        Me.LinkFile.Name = "LinkFile"
+        '
+        'lbllocal
+        '
+        Me.lbllocal.Text = "No"
+        Me.lbllocal.AutoSize = True
+        Me.lbllocal.Name = "lbllocal"
+        '
+        'lblremote
+        '
+        Me.lblremote.Text = "No"
+        Me.lblremote.AutoSize = True
+        Me.lblremote.Name = "lblremote"
+        '
+        'lblsp
+        '
+        Me.lblsp.Text = "No"
+        Me.lblsp.AutoSize = True
+        Me.lblsp.Name = "lblsp"
+        '
+        'FileFormatPanel
+        '
+        Me.FileFormatPanel.AutoSize = True
+        Me.FileFormatPanel.ColumnCount = 2
+        Me.FileFormatPanel.Name = "FileFormatPanel"
+        Me.FileFormatPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.LinkFileFormat, Me.lblExtName})
+        '
+        'LinkFileFormat
+        '
+        Me.LinkFileFormat.Text = "File format"
+        Me.LinkFileFormat.AutoSize = True
+        Me.LinkFileFormat.Name = "LinkFileFormat"
+        '
+        'lblExtName
+        '
+        Me.lblExtName.Text = ".XLSX"
+        Me.lblExtName.AutoSize = True
+        Me.lblExtName.Name = "lblExtName"
+        '
+        'LinkViewTargets
+        '
+        Me.LinkViewTargets.Text = "Targets"
+        Me.LinkViewTargets.AutoSize = True
+        Me.LinkViewTargets.Name = "LinkViewTargets"
+        '
+        'LinkViewColumns
+        '
+        Me.LinkViewColumns.Text = "Columns"
+        Me.LinkViewColumns.AutoSize = True
+        Me.LinkViewColumns.Name = "LinkViewColumns"
+        '
+        'LinkViewFilters
+        '
+        Me.LinkViewFilters.Text = "Filters"
+        Me.LinkViewFilters.AutoSize = True
+        Me.LinkViewFilters.Name = "LinkViewFilters"
+        '
+        'TableLayoutPanel4
+        '
+        Me.TableLayoutPanel4.AutoSize = True
+        Me.TableLayoutPanel4.ColumnCount = 2
+        Me.TableLayoutPanel4.Name = "TableLayoutPanel4"
+        Me.TableLayoutPanel4.Controls.AddRange(New System.Windows.Forms.Control() {Me.pictureBox8, Me.LinkTaskList})
+        '
+        'pictureBox8
+        '
+        Me.pictureBox8.Size = New System.Drawing.Size(16, 16)
+        Me.pictureBox8.Visible = False
+        Me.pictureBox8.Name = "pictureBox8"
+        '
+        'LinkTaskList
+        '
+        Me.LinkTaskList.Text = "Task list"
+        Me.LinkTaskList.AutoSize = True
+        Me.LinkTaskList.Visible = False
+        Me.LinkTaskList.Name = "LinkTaskList"
+        '
+        'FlowLayoutPanel1
+        '
+        Me.FlowLayoutPanel1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.FlowLayoutPanel1.AutoSize = True
+        Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
+        Me.FlowLayoutPanel1.Controls.AddRange(New System.Windows.Forms.Control() {Me.lblreportname})
+        '
+        'lblreportname
+        '
+        Me.lblreportname.AutoSize = True
+        Me.lblreportname.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.lblreportname.Name = "lblreportname"
+        '
+        'BtnScheduleTask
+        '
+        Me.BtnScheduleTask.Text = "Schedule Task"
+        Me.BtnScheduleTask.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.BtnScheduleTask.Height = 32
+        Me.BtnScheduleTask.Name = "BtnScheduleTask"
+        '
+        'ContexFileFormat
+        '
+        Me.ContexFileFormat.Name = "ContexFileFormat"
+        Me.ContexFileFormat.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuExcel, Me.ToolStripMenuCsv, Me.ToolStripMenuHtml, Me.ToolStripMenuText})
+        '
+        'ToolStripMenuExcel
+        '
+        Me.ToolStripMenuExcel.Text = "Excel (.xlsx)"
+        Me.ToolStripMenuExcel.Name = "ToolStripMenuExcel"
+        '
+        'ToolStripMenuCsv
+        '
+        Me.ToolStripMenuCsv.Text = "CSV (.csv)"
+        Me.ToolStripMenuCsv.Name = "ToolStripMenuCsv"
+        '
+        'ToolStripMenuHtml
+        '
+        Me.ToolStripMenuHtml.Text = "HTML (.html)"
+        Me.ToolStripMenuHtml.Name = "ToolStripMenuHtml"
+        '
+        'ToolStripMenuText
+        '
+        Me.ToolStripMenuText.Text = "Text (.txt)"
+        Me.ToolStripMenuText.Name = "ToolStripMenuText"
+        '
+        'ContextMenuStrip1
+        '
+        Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripEdit, Me.ToolStripRefresh, Me.ToolStripRun, Me.ToolStripStop, Me.ToolStripEnable, Me.ToolStripDisable, Me.ToolStripDelete})
+        '
+        'ToolStripEdit
+        '
+        Me.ToolStripEdit.Text = "Edit"
+        Me.ToolStripEdit.Name = "ToolStripEdit"
+        '
+        'ToolStripRefresh
+        '
+        Me.ToolStripRefresh.Text = "Refresh"
+        Me.ToolStripRefresh.Name = "ToolStripRefresh"
+        '
+        'ToolStripRun
+        '
+        Me.ToolStripRun.Text = "Run"
+        Me.ToolStripRun.Name = "ToolStripRun"
+        '
+        'ToolStripStop
+        '
+        Me.ToolStripStop.Text = "Stop"
+        Me.ToolStripStop.Name = "ToolStripStop"
+        '
+        'ToolStripEnable
+        '
+        Me.ToolStripEnable.Text = "Enable"
+        Me.ToolStripEnable.Name = "ToolStripEnable"
+        '
+        'ToolStripDisable
+        '
+        Me.ToolStripDisable.Text = "Disable"
+        Me.ToolStripDisable.Name = "ToolStripDisable"
+        '
+        'ToolStripDelete
+        '
+        Me.ToolStripDelete.Text = "Delete"
+        Me.ToolStripDelete.Name = "ToolStripDelete"
+        '
+        'AutoScheduler
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1000, 640)
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.TabControl1, Me.StatusLayoutPanel, Me.FlowLayoutPanel1, Me.BtnScheduleTask})
+        Me.Name = "AutoScheduler"
+        Me.Text = "Automate Scheduler"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+
     Friend WithEvents TabSaveLocation As System.Windows.Forms.TabPage
     Friend WithEvents PanelMainLocation As System.Windows.Forms.Panel
     Friend WithEvents Label20 As System.Windows.Forms.Label

@@ -129,7 +129,7 @@ Public Class SmtpConfigForm
             ' An empty password box writes no Password key. Loading then shows no mask, and the
             ' test send falls back to default credentials.
             If PasswordTextBox.Text.Length > 0 And PasswordTextBox.Text <> "************************" Then
-                objini.WriteValue(strfilename, "Password", PasswordProtector.Encrypt(PasswordTextBox.Text))
+                objini.WriteValue(strfilename, "Password", DataProtection.ProtectionHelper.ProtectText(PasswordTextBox.Text))
             End If
             If PasswordTextBox.Text = "************************" Then
                 objini.WriteValue(strfilename, "Password", STRtext)
@@ -179,7 +179,7 @@ Public Class SmtpConfigForm
             If txtport.Text = "Port" Then
                 MsgBox("'Port' is not a valid port number", MsgBoxStyle.OkOnly)
                 Exit Sub
-            ElseIf System.Text.RegularExpressions.Regex.IsMatch(txtport.Text, "[^0-9]") = False AndAlso txtport.Text <> "" Then
+            ElseIf System.Text.RegularExpressions.Regex.IsMatch(txtport.Text, "[^0-9]") = True AndAlso txtport.Text <> "" Then
                 MsgBox("Invalid PortNumber", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
@@ -227,7 +227,7 @@ Public Class SmtpConfigForm
 
                     If objini.ReadValue("Password", strfilename) IsNot Nothing Then
                         Dim strpass As String = objini.ReadValue("Password", strfilename)
-                        SMTP.Credentials = New System.Net.NetworkCredential(txtusername.Text, PasswordProtector.Decrypt(strpass))
+                        SMTP.Credentials = New System.Net.NetworkCredential(txtusername.Text, DataProtection.ProtectionHelper.UnprotectText(strpass))
                     End If
 
                 End If
@@ -277,7 +277,7 @@ Public Class SmtpConfigForm
 
             Me.Cursor = Cursors.Arrow
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
-            Logger.WriteLog(ex.Message)
+            AutomateScheduler.FlowLogger.FlowThis(ex.Message)
         End Try
 
     End Sub
