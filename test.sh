@@ -24,9 +24,10 @@ for proj in "$here"/0*/tests/*.vbproj; do
   if ! dotnet build "$proj" -nologo -v q > /tmp/test-build.log 2>&1; then
     cat /tmp/test-build.log; echo "build failed: $proj"; failed=$((failed + 1)); continue
   fi
-  runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+  # The runner is copied beside the tests, so that the programs' own folder is the tests' folder.
+  cp -n ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/* "$dir/bin/Debug/net48/"
   dll=$(ls "$dir"/bin/Debug/net48/*.Tests.dll)
-  (cd "$dir/bin/Debug/net48" && mono "$runner" "$dll" -noshadow -parallel none) > /tmp/test-run.log 2>&1
+  (cd "$dir/bin/Debug/net48" && timeout 1200 mono ./xunit.console.exe "$dll" -noshadow -parallel none) > /tmp/test-run.log 2>&1
   cat /tmp/test-run.log
   line=$(grep -E "Total: [0-9]+" /tmp/test-run.log | tail -1)
   total=$(echo "$line" | sed -E 's/.*Total: ([0-9]+).*/\1/')

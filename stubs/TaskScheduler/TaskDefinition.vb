@@ -67,7 +67,7 @@ Public Class TaskDefinition
             task.Add(New XElement("Exec", New XAttribute("Path", exec.Path), New XAttribute("Arguments", If(exec.Arguments, "")), New XAttribute("WorkingDirectory", If(exec.WorkingDirectory, ""))))
         Next
         For Each trigger As Trigger In Triggers
-            Dim element As New XElement(trigger.GetType().Name, New XAttribute("Interval", trigger.Repetition.Interval), New XAttribute("Duration", trigger.Repetition.Duration))
+            Dim element As New XElement(trigger.GetType().Name, New XAttribute("Interval", trigger.Repetition.Interval.ToString()), New XAttribute("Duration", trigger.Repetition.Duration.ToString()))
             For Each member As PropertyInfo In TriggerProperties(trigger)
                 Dim value As Object = member.GetValue(trigger)
                 If TypeOf value Is Integer() Then value = String.Join(",", CType(value, Integer()))

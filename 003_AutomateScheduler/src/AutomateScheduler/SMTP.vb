@@ -197,7 +197,7 @@ Public Class SMTP
         'read decrypted password from local config file
         If txtpw.Text = "-------------------------------------------" Then
             Try
-                Dim path = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().CodeBase)
+                Dim path = Application.StartupPath
                 Dim uri As New Uri(path)
                 Dim configFileLoc1 As String = uri.LocalPath & "\" & "SMTP.config"
                 If File.Exists(configFileLoc1) = True Then
@@ -303,7 +303,7 @@ Public Class SMTP
     End Sub
     Private Sub SMTP_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
-            Dim path = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().CodeBase)
+            Dim path = Application.StartupPath
             Dim uri As New Uri(path)
             Dim configFileLoc1 As String = uri.LocalPath & "\" & "SMTP.config"
             If File.Exists(configFileLoc1) = True Then

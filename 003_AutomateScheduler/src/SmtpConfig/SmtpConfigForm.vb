@@ -216,8 +216,8 @@ Public Class SmtpConfigForm
 
             Try
 
-                ' CodeBase is a URI. Uri.LocalPath turns it back into a file-system path.
-                Dim strpath As String = IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().CodeBase)
+                ' The program's folder, as a URI and back, so Uri.LocalPath gives a file-system path.
+                Dim strpath As String = Application.StartupPath
                 Dim uri As New Uri(strpath)
                 Dim Fpath As String = uri.LocalPath
                 Dim strfilename As String
@@ -353,7 +353,7 @@ Public Class SmtpConfigForm
 
         Try
 
-            Dim strpath As String = IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().CodeBase)
+            Dim strpath As String = Application.StartupPath
             Dim uri As New Uri(strpath)
             Dim Fpath As String = uri.LocalPath
             Dim strfilename As String
