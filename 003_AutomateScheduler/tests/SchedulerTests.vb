@@ -3,66 +3,7 @@ Imports AutomateScheduler
 Imports Microsoft.Win32.TaskScheduler
 
 Public Class SchedulerTests
-    Implements IDisposable
-
-    Private ReadOnly AppFolder As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c) & "/"
-    Private ReadOnly Answerer As New DialogAnswerer()
-    Private Form As AutoScheduler
-
-    Public Sub New()
-        Environment.SetEnvironmentVariable("TASK_SCHEDULER_STORE", Path.Combine(Path.GetTempPath(), "tasks-" & Guid.NewGuid.ToString("N")))
-        Directory.CreateDirectory(AppFolder & "ScheduledReports")
-        For Each report As String In {"daily", "weekly", "monthly"}
-            File.WriteAllText(AppFolder & "ScheduledReports/" & report & ".config", "<configuration><appSettings><add key=""QueryName"" value=""" & report & " users"" />" &
-                              "<add key=""Email"" value=""true"" /><add key=""SaveLocation"" value=""false"" /><add key=""to"" value=""admins@example.org"" /></appSettings></configuration>")
-        Next
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Answerer.Dispose()
-        If Form IsNot Nothing Then Form.Dispose()
-    End Sub
-
-    ''' <summary>
-    ''' Opens the scheduler as a start with that argument opens it.
-    ''' </summary>
-    Private Sub Open(ByVal argument As String)
-        AppSettings.ModeNames.AppReplaceToken = argument
-        Form = New AutoScheduler()
-        Form.Show()
-        Application.DoEvents()
-    End Sub
-
-    Private Function Ctl(Of T)(ByVal name As String) As T
-        Return CType(GetType(AutoScheduler).GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase).GetValue(Form), T)
-    End Function
-
-    Private Sub Invoke(ByVal name As String)
-        GetType(AutoScheduler).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Form, Nothing)
-    End Sub
-
-    Private Sub Check(ByVal list As String, ParamArray items As String())
-        Dim box As CheckedListBox = Ctl(Of CheckedListBox)(list)
-        For Each item As String In items
-            box.SetItemChecked(box.Items.IndexOf(item), True)
-        Next
-    End Sub
-
-    Private Sub Schedule(ByVal taskName As String, ByVal report As String, ByVal mode As String)
-        Ctl(Of TextBox)("txttaskname").Text = taskName
-        AppSettings.JobArgument = report
-        AppSettings.ConfigFilePathToUse = AppFolder & "ScheduledReports/" & report
-        Form.tabControlMode.SelectedTab = Ctl(Of TabPage)(mode)
-        Form.SetSchedule(AppFolder, False)
-    End Sub
-
-    Private Function Row(ByVal taskName As String) As String()
-        Return Form.ListView1.Items.Cast(Of ListViewItem).Single(Function(item) item.Text = taskName).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(cell) cell.Text).ToArray()
-    End Function
-
-    Private Sub SelectRow(ByVal taskName As String)
-        Form.ListView1.Items.Cast(Of ListViewItem).Single(Function(item) item.Text = taskName).Selected = True
-    End Sub
+    Inherits SchedulerFormTest
 
     <Fact>
     Public Sub StartsInViewModeOrOnAReport()

@@ -314,7 +314,7 @@ Partial Public Class AutoScheduler
     End Function
 
 
-    Private Sub BrowseRemoteLocation(sender As Object, e As EventArgs)
+    Private Sub BrowseRemoteLocation(sender As Object, e As EventArgs) Handles BtnSetRemotePath.Click
 
         ' Domain.GetComputerDomain throws ActiveDirectoryObjectNotFoundException when the machine
         ' is not joined to a domain. The text shown is in DOMAIN\MACHINE form.

@@ -536,7 +536,7 @@ Partial Public Class AutoScheduler
         End If
     End Sub
 
-    Private Sub ReloadTasksOnLoad(sender As System.Object, e As System.EventArgs) Handles BtnRefresh.Click
+    Private Sub ReloadTasksOnLoad(sender As System.Object, e As System.EventArgs) Handles BtnRefresh.Click, ToolStripRefresh.Click
         LoadAllTasks()
 
         If ListView1.Items.Count = 0 Then

@@ -13,6 +13,7 @@ Partial Class AutoScheduler
         Me.PanelMainTask = New System.Windows.Forms.Panel()
         Me.tableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
         Me.ChbEnabled = New System.Windows.Forms.CheckBox()
+        Me.labelOneTimeOnlyTag = New System.Windows.Forms.Label()
         Me.txttaskname = New System.Windows.Forms.TextBox()
         Me.checkBoxOneTimeOnlyActive = New System.Windows.Forms.CheckBox()
         Me.dateTimePickerStartDate = New System.Windows.Forms.DateTimePicker()
@@ -34,10 +35,11 @@ Partial Class AutoScheduler
         Me.checkedListBoxMonthlyWeekDay = New System.Windows.Forms.CheckedListBox()
         Me.CheckBox2 = New System.Windows.Forms.CheckBox()
         Me.ComboBox1 = New System.Windows.Forms.ComboBox()
-        Me.labelOneTimeOnlyTag = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
         Me.ComboBox2 = New System.Windows.Forms.ComboBox()
         Me.ChkExpire = New System.Windows.Forms.CheckBox()
         Me.dateTimePickerEndDate = New System.Windows.Forms.DateTimePicker()
+        Me.button4 = New System.Windows.Forms.Button()
         Me.TabEmail = New System.Windows.Forms.TabPage()
         Me.PanelMainEmail = New System.Windows.Forms.Panel()
         Me.tableLayoutPanel3 = New System.Windows.Forms.TableLayoutPanel()
@@ -49,6 +51,7 @@ Partial Class AutoScheduler
         Me.TxbTo = New System.Windows.Forms.TextBox()
         Me.TxbSubject = New System.Windows.Forms.TextBox()
         Me.RTxbMessage = New System.Windows.Forms.RichTextBox()
+        Me.BtnAddReportINfo = New System.Windows.Forms.Button()
         Me.ChkAttachment = New System.Windows.Forms.CheckBox()
         Me.ChkNotifylink = New System.Windows.Forms.CheckBox()
         Me.ChkEmbedHtml = New System.Windows.Forms.CheckBox()
@@ -68,6 +71,7 @@ Partial Class AutoScheduler
         Me.TxbLocalPath = New System.Windows.Forms.TextBox()
         Me.BtnLocalBrowse = New System.Windows.Forms.Button()
         Me.ChkRemoteSave = New System.Windows.Forms.CheckBox()
+        Me.btninfo = New System.Windows.Forms.Button()
         Me.pnlremotesave = New System.Windows.Forms.Panel()
         Me.TxbRemotePath = New System.Windows.Forms.TextBox()
         Me.BtnSetRemotePath = New System.Windows.Forms.Button()
@@ -76,6 +80,7 @@ Partial Class AutoScheduler
         Me.TxbSharepoint = New System.Windows.Forms.TextBox()
         Me.TxbSpPath = New System.Windows.Forms.TextBox()
         Me.BtnSetSP = New System.Windows.Forms.Button()
+        Me.BtnRestore = New System.Windows.Forms.Button()
         Me.TabTaskList = New System.Windows.Forms.TabPage()
         Me.ListView1 = New System.Windows.Forms.ListView()
         Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader()
@@ -95,6 +100,8 @@ Partial Class AutoScheduler
         Me.BtnRemoveTask = New System.Windows.Forms.Button()
         Me.BtnEnableTask = New System.Windows.Forms.Button()
         Me.BtnDisable = New System.Windows.Forms.Button()
+        Me.BtnButton = New System.Windows.Forms.Button()
+        Me.Button2 = New System.Windows.Forms.Button()
         Me.BtnAccount = New System.Windows.Forms.Button()
         Me.BtnViewLog = New System.Windows.Forms.Button()
         Me.StatusLayoutPanel = New System.Windows.Forms.TableLayoutPanel()
@@ -120,6 +127,8 @@ Partial Class AutoScheduler
         Me.LinkViewColumns = New System.Windows.Forms.LinkLabel()
         Me.LinkViewFilters = New System.Windows.Forms.LinkLabel()
         Me.TableLayoutPanel4 = New System.Windows.Forms.TableLayoutPanel()
+        Me.Button3 = New System.Windows.Forms.Button()
+        Me.button1 = New System.Windows.Forms.Button()
         Me.pictureBox8 = New System.Windows.Forms.PictureBox()
         Me.LinkTaskList = New System.Windows.Forms.LinkLabel()
         Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
@@ -167,13 +176,19 @@ Partial Class AutoScheduler
         Me.tableLayoutPanel1.AutoSize = True
         Me.tableLayoutPanel1.ColumnCount = 1
         Me.tableLayoutPanel1.Name = "tableLayoutPanel1"
-        Me.tableLayoutPanel1.Controls.AddRange(New System.Windows.Forms.Control() {Me.ChbEnabled, Me.txttaskname, Me.checkBoxOneTimeOnlyActive, Me.dateTimePickerStartDate, Me.labelStartDate, Me.dateTimePickerTriggerTime, Me.tabControlMode, Me.CheckBox2, Me.ComboBox1, Me.labelOneTimeOnlyTag, Me.ComboBox2, Me.ChkExpire, Me.dateTimePickerEndDate})
+        Me.tableLayoutPanel1.Controls.AddRange(New System.Windows.Forms.Control() {Me.ChbEnabled, Me.labelOneTimeOnlyTag, Me.txttaskname, Me.checkBoxOneTimeOnlyActive, Me.dateTimePickerStartDate, Me.labelStartDate, Me.dateTimePickerTriggerTime, Me.tabControlMode, Me.CheckBox2, Me.ComboBox1, Me.Label3, Me.ComboBox2, Me.ChkExpire, Me.dateTimePickerEndDate, Me.button4})
         '
         'ChbEnabled
         '
         Me.ChbEnabled.Text = "Enable Daily Task"
         Me.ChbEnabled.AutoSize = True
         Me.ChbEnabled.Name = "ChbEnabled"
+        '
+        'labelOneTimeOnlyTag
+        '
+        Me.labelOneTimeOnlyTag.Text = "Task Name:"
+        Me.labelOneTimeOnlyTag.AutoSize = True
+        Me.labelOneTimeOnlyTag.Name = "labelOneTimeOnlyTag"
         '
         'txttaskname
         '
@@ -312,11 +327,11 @@ Partial Class AutoScheduler
         Me.ComboBox1.Items.AddRange(New Object() {"1 min", "5 min", "10 min", "15 min", "30 min", "45 min", "1 hour"})
         Me.ComboBox1.Name = "ComboBox1"
         '
-        'labelOneTimeOnlyTag
+        'Label3
         '
-        Me.labelOneTimeOnlyTag.Text = "for a duration of"
-        Me.labelOneTimeOnlyTag.AutoSize = True
-        Me.labelOneTimeOnlyTag.Name = "labelOneTimeOnlyTag"
+        Me.Label3.Text = "For a duration of:"
+        Me.Label3.AutoSize = True
+        Me.Label3.Name = "Label3"
         '
         'ComboBox2
         '
@@ -334,6 +349,12 @@ Partial Class AutoScheduler
         '
         Me.dateTimePickerEndDate.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.dateTimePickerEndDate.Name = "dateTimePickerEndDate"
+        '
+        'button4
+        '
+        Me.button4.Text = "Reset"
+        Me.button4.AutoSize = True
+        Me.button4.Name = "button4"
         '
         'TabEmail
         '
@@ -355,7 +376,7 @@ Partial Class AutoScheduler
         Me.tableLayoutPanel3.ColumnCount = 1
         Me.tableLayoutPanel3.Enabled = False
         Me.tableLayoutPanel3.Name = "tableLayoutPanel3"
-        Me.tableLayoutPanel3.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label11, Me.lblSMTPconfigured, Me.BtnCustTemp, Me.TxbFrom, Me.TxbTo, Me.TxbSubject, Me.RTxbMessage, Me.ChkAttachment, Me.ChkNotifylink, Me.ChkEmbedHtml, Me.RadioClearTxt, Me.RadioHtml, Me.panel14, Me.lblmimic})
+        Me.tableLayoutPanel3.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label11, Me.lblSMTPconfigured, Me.BtnCustTemp, Me.TxbFrom, Me.TxbTo, Me.TxbSubject, Me.RTxbMessage, Me.BtnAddReportINfo, Me.ChkAttachment, Me.ChkNotifylink, Me.ChkEmbedHtml, Me.RadioClearTxt, Me.RadioHtml, Me.panel14, Me.lblmimic})
         '
         'ChkEnableEmail
         '
@@ -400,6 +421,12 @@ Partial Class AutoScheduler
         '
         Me.RTxbMessage.Size = New System.Drawing.Size(300, 90)
         Me.RTxbMessage.Name = "RTxbMessage"
+        '
+        'BtnAddReportINfo
+        '
+        Me.BtnAddReportINfo.Text = "Add report info"
+        Me.BtnAddReportINfo.AutoSize = True
+        Me.BtnAddReportINfo.Name = "BtnAddReportINfo"
         '
         'ChkAttachment
         '
@@ -492,7 +519,7 @@ Partial Class AutoScheduler
         Me.tableLayoutPanel2.ColumnCount = 1
         Me.tableLayoutPanel2.Enabled = False
         Me.tableLayoutPanel2.Name = "tableLayoutPanel2"
-        Me.tableLayoutPanel2.Controls.AddRange(New System.Windows.Forms.Control() {Me.ChkSaveLocal, Me.TxbLocalPath, Me.BtnLocalBrowse, Me.ChkRemoteSave, Me.pnlremotesave, Me.ChkSharePoint, Me.pnlsp})
+        Me.tableLayoutPanel2.Controls.AddRange(New System.Windows.Forms.Control() {Me.ChkSaveLocal, Me.TxbLocalPath, Me.BtnLocalBrowse, Me.ChkRemoteSave, Me.btninfo, Me.pnlremotesave, Me.ChkSharePoint, Me.pnlsp, Me.BtnRestore})
         '
         'ChkSaveLocations
         '
@@ -522,6 +549,12 @@ Partial Class AutoScheduler
         Me.ChkRemoteSave.Text = "Network share"
         Me.ChkRemoteSave.AutoSize = True
         Me.ChkRemoteSave.Name = "ChkRemoteSave"
+        '
+        'btninfo
+        '
+        Me.btninfo.Text = "?"
+        Me.btninfo.AutoSize = True
+        Me.btninfo.Name = "btninfo"
         '
         'pnlremotesave
         '
@@ -570,6 +603,12 @@ Partial Class AutoScheduler
         Me.BtnSetSP.Text = "Set"
         Me.BtnSetSP.Location = New System.Drawing.Point(306, 0)
         Me.BtnSetSP.Name = "BtnSetSP"
+        '
+        'BtnRestore
+        '
+        Me.BtnRestore.Text = "Restore"
+        Me.BtnRestore.AutoSize = True
+        Me.BtnRestore.Name = "BtnRestore"
         '
         'TabTaskList
         '
@@ -653,7 +692,7 @@ Partial Class AutoScheduler
         Me.FlowLayoutPanel8.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.FlowLayoutPanel8.AutoSize = True
         Me.FlowLayoutPanel8.Name = "FlowLayoutPanel8"
-        Me.FlowLayoutPanel8.Controls.AddRange(New System.Windows.Forms.Control() {Me.BtnRefresh, Me.BtnEditSelectedTask, Me.BtnRunSelected, Me.BtnRemoveTask, Me.BtnEnableTask, Me.BtnDisable, Me.BtnAccount, Me.BtnViewLog})
+        Me.FlowLayoutPanel8.Controls.AddRange(New System.Windows.Forms.Control() {Me.BtnRefresh, Me.BtnEditSelectedTask, Me.BtnRunSelected, Me.BtnRemoveTask, Me.BtnEnableTask, Me.BtnDisable, Me.BtnButton, Me.Button2, Me.BtnAccount, Me.BtnViewLog})
         '
         'BtnRefresh
         '
@@ -691,6 +730,18 @@ Partial Class AutoScheduler
         Me.BtnDisable.AutoSize = True
         Me.BtnDisable.Name = "BtnDisable"
         '
+        'BtnButton
+        '
+        Me.BtnButton.Text = "Stop"
+        Me.BtnButton.AutoSize = True
+        Me.BtnButton.Name = "BtnButton"
+        '
+        'Button2
+        '
+        Me.Button2.Text = "Task Scheduler"
+        Me.Button2.AutoSize = True
+        Me.Button2.Name = "Button2"
+        '
         'BtnAccount
         '
         Me.BtnAccount.Text = "Run as account"
@@ -709,7 +760,7 @@ Partial Class AutoScheduler
         Me.StatusLayoutPanel.Width = 200
         Me.StatusLayoutPanel.ColumnCount = 1
         Me.StatusLayoutPanel.Name = "StatusLayoutPanel"
-        Me.StatusLayoutPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.FlowTrigger, Me.FlowEmail, Me.FlowLocation, Me.FileFormatPanel, Me.LinkViewTargets, Me.LinkViewColumns, Me.LinkViewFilters, Me.TableLayoutPanel4})
+        Me.StatusLayoutPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.FlowTrigger, Me.FlowEmail, Me.FlowLocation, Me.FileFormatPanel, Me.LinkViewTargets, Me.LinkViewColumns, Me.LinkViewFilters, Me.TableLayoutPanel4, Me.Button3, Me.button1})
         '
         'FlowTrigger
         '
@@ -847,6 +898,18 @@ Partial Class AutoScheduler
         Me.TableLayoutPanel4.ColumnCount = 2
         Me.TableLayoutPanel4.Name = "TableLayoutPanel4"
         Me.TableLayoutPanel4.Controls.AddRange(New System.Windows.Forms.Control() {Me.pictureBox8, Me.LinkTaskList})
+        '
+        'Button3
+        '
+        Me.Button3.Text = "Update / Save"
+        Me.Button3.AutoSize = True
+        Me.Button3.Name = "Button3"
+        '
+        'button1
+        '
+        Me.button1.Text = "Close"
+        Me.button1.AutoSize = True
+        Me.button1.Name = "button1"
         '
         'pictureBox8
         '
