@@ -42,6 +42,12 @@ Public Class EventTests
         Assert.True(Form.ChkSaveLocal.Checked)
         Assert.Equal("/srv/reports", Form.TxbLocalPath.Text)
 
+        ' The task runs the engine from the program's folder.
+        Dim logsBefore As String = RunLogText()
+        SelectRow("Daily")
+        Click(Form.ToolStripRun)
+        Assert.True(EngineRan(logsBefore, "daily.config"), "AlriTro.exe ran with daily.config")
+
         ' The SharePoint target goes into the same report file.
         Form.TxbSharepoint.Text = "file:///srv/site"
         Form.TxbSpPath.Text = "/Docs/"

@@ -81,4 +81,21 @@ Public MustInherit Class SchedulerFormTest
         Form.ListView1.Items.Cast(Of ListViewItem).Single(Function(item) item.Text = taskName).Selected = True
     End Sub
 
+    Protected Shared Function RunLogText() As String
+        Dim folder As String = AlriTro.ScheduleAutomation.RunLogPath.Replace("\", "/")
+        If Not Directory.Exists(folder) Then Return ""
+        Return String.Join("", Directory.GetFiles(folder, "RunLog_*").OrderBy(Function(name) name).Select(Function(name) File.ReadAllText(name)))
+    End Function
+
+    ''' <summary>
+    ''' Whether the engine's run log, grown past what it held before, names the settings file.
+    ''' </summary>
+    Protected Shared Function EngineRan(ByVal logsBefore As String, ByVal settingsName As String) As Boolean
+        For attempt As Integer = 1 To 100
+            If RunLogText().Length > logsBefore.Length AndAlso RunLogText().Substring(logsBefore.Length).Contains(settingsName) Then Return True
+            Threading.Thread.Sleep(100)
+        Next
+        Return False
+    End Function
+
 End Class

@@ -88,13 +88,7 @@ Public Class SchedulerTests
         SelectRow("DailyReport")
         Dim logsBefore As String = RunLogText()
         Invoke("RunSelectedTask")
-        Dim ran As Boolean = False
-        For attempt As Integer = 1 To 100
-            ran = RunLogText().Length > logsBefore.Length AndAlso RunLogText().Substring(logsBefore.Length).Contains("daily.config")
-            If ran Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-        Assert.True(ran, "AlriTro.exe ran with daily.config")
+        Assert.True(EngineRan(logsBefore, "daily.config"), "AlriTro.exe ran with daily.config")
         Assert.NotEqual("", Row("DailyReport")(7))
 
         ' Remove.
@@ -106,11 +100,6 @@ Public Class SchedulerTests
         End Using
     End Sub
 
-    Private Shared Function RunLogText() As String
-        Dim folder As String = AlriTro.ScheduleAutomation.RunLogPath.Replace("\", "/")
-        If Not Directory.Exists(folder) Then Return ""
-        Return String.Join("", Directory.GetFiles(folder, "RunLog_*").OrderBy(Function(name) name).Select(Function(name) File.ReadAllText(name)))
-    End Function
 
     <Fact>
     Public Sub ValidationsStopTheSchedule()

@@ -236,9 +236,11 @@ Public Class Task
     Public Function Run(ParamArray parameters As String()) As Process
         Dim started As Process = Nothing
         For Each exec As ExecAction In Definition.Actions.OfType(Of ExecAction)()
-            Dim program As String = exec.Path
-            If Not Path.IsPathRooted(program) AndAlso Not String.IsNullOrEmpty(exec.WorkingDirectory) Then program = Path.Combine(exec.WorkingDirectory, program)
-            Dim info As New ProcessStartInfo(program, exec.Arguments) With {.UseShellExecute = False, .WorkingDirectory = exec.WorkingDirectory}
+            ' The paths are Windows paths: their backslashes are this machine's separators.
+            Dim program As String = exec.Path.Replace("\"c, Path.DirectorySeparatorChar)
+            Dim folder As String = If(exec.WorkingDirectory, "").Replace("\"c, Path.DirectorySeparatorChar)
+            If Not Path.IsPathRooted(program) AndAlso folder <> "" Then program = Path.Combine(folder, program)
+            Dim info As New ProcessStartInfo(program, exec.Arguments) With {.UseShellExecute = False, .WorkingDirectory = folder}
             If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso program.EndsWith(".exe", StringComparison.OrdinalIgnoreCase) Then
                 info.FileName = "mono"
                 info.Arguments = """" & program & """ " & exec.Arguments
