@@ -6,7 +6,7 @@ here=$(cd "$(dirname "$0")" && pwd)
 need=""
 command -v mono >/dev/null || need="$need mono-complete"
 command -v Xvfb >/dev/null || need="$need xvfb"
-command -v slapd >/dev/null || need="$need slapd ldap-utils"
+[ -x /usr/sbin/slapd ] && command -v ldapadd >/dev/null || need="$need slapd ldap-utils"
 /usr/bin/python3 -c "import aiosmtpd" 2>/dev/null || need="$need python3-aiosmtpd"
 if [ -n "$need" ]; then
   apt-get update -qq >/dev/null && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $need >/dev/null || exit 1
@@ -17,6 +17,7 @@ if [ -z "${DISPLAY:-}" ]; then
   xvfb=$!
   trap 'kill $xvfb 2>/dev/null' EXIT
   export DISPLAY=:97
+  sleep 1
 fi
 passed=0; failed=0
 for proj in "$here"/0*/tests/*.vbproj; do
