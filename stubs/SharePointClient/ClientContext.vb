@@ -6,7 +6,6 @@ Imports System.IO
 Namespace Microsoft.SharePoint.Client
 
 Public Class ClientContext
-    Implements IDisposable
 
     Private ReadOnly _siteFolder As String
     Private ReadOnly _loaded As New List(Of ClientObject)
@@ -42,9 +41,6 @@ Public Class ClientContext
     Friend Function LocalPath(ByVal serverRelativeUrl As String) As String
         Return Path.Combine(_siteFolder, serverRelativeUrl.TrimStart("/"c).Replace("/"c, Path.DirectorySeparatorChar))
     End Function
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-    End Sub
 
 End Class
 

@@ -59,12 +59,6 @@ Public Class TaskFolder
         _folder = folder
     End Sub
 
-    Public ReadOnly Property Name As String
-        Get
-            Return Path.GetFileName(_folder)
-        End Get
-    End Property
-
     Public Function CreateFolder(ByVal subFolderName As String, Optional ByVal securityDescriptor As String = Nothing, Optional ByVal exceptionOnExists As Boolean = True) As TaskFolder
         Dim folder As String = Path.Combine(_folder, subFolderName)
         If Directory.Exists(folder) AndAlso exceptionOnExists Then Throw New IOException("The folder " & subFolderName & " already exists.")
@@ -85,7 +79,7 @@ Public Class TaskFolder
         definition.Principal.UserId = userId
         definition.Principal.LogonType = logonType
         Dim task As New Task(_service, file)
-        task.Save(definition, Nothing)
+        task.Save(definition)
         Return task
     End Function
 
@@ -152,18 +146,12 @@ Public Class Task
         Return XElement.Load(_file)
     End Function
 
-    Friend Sub Save(ByVal definition As TaskDefinition, ByVal previous As XElement)
-        Dim task As XElement = definition.ToXml()
-        If previous IsNot Nothing Then
-            For Each kept As String In {"LastRunTime", "ProcessId"}
-                If previous.Attribute(kept) IsNot Nothing Then task.SetAttributeValue(kept, previous.Attribute(kept).Value)
-            Next
-        End If
-        task.Save(_file)
+    Friend Sub Save(ByVal definition As TaskDefinition)
+        definition.ToXml().Save(_file)
     End Sub
 
     ''' <summary>
-    ''' Read from the task file each time; a change to it is kept by RegisterChanges.
+    ''' Read from the task file once; a change to it is kept when it is registered again.
     ''' </summary>
     Public ReadOnly Property Definition As TaskDefinition
         Get
@@ -172,10 +160,6 @@ Public Class Task
         End Get
     End Property
     Private _definition As TaskDefinition
-
-    Public Sub RegisterChanges()
-        Save(Definition, Load())
-    End Sub
 
     Public Property Enabled As Boolean
         Get

@@ -13,7 +13,6 @@ Public MustInherit Class Trigger
 
     Public Property StartBoundary As DateTime = DateTime.Now
     Public Property EndBoundary As DateTime = DateTime.MaxValue
-    Public Property Enabled As Boolean = True
     Public ReadOnly Property Repetition As New RepetitionPattern
 
     ''' <summary>
