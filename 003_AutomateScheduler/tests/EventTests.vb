@@ -23,6 +23,15 @@ Public Class EventTests
         Assert.Equal("Task Added!", Answerer.Messages.Single)
         Assert.Equal({"Users", "True", "True", "/srv/reports", ".csv"}, {"subject", "attach", "SaveLocation", "TxbLocalPath", "ExportFileName"}.Select(Function(key) Setting(key, "daily.config")))
         Assert.Equal({"Daily", "Ready", "daily users", "True", "True"}, Row("Daily").Take(2).Concat({Row("Daily")(2), Row("Daily")(4), Row("Daily")(5)}))
+        ' Restore brings the stored save locations back, on a report start as while a task is edited.
+        Dim restoresSaveLocations As System.Action = Sub()
+                                                         Form.ChkSaveLocal.Checked = False
+                                                         Form.TxbLocalPath.Text = ""
+                                                         Click(Form.BtnRestore)
+                                                         Assert.True(Form.ChkSaveLocal.Checked)
+                                                         Assert.Equal("/srv/reports", Form.TxbLocalPath.Text)
+                                                     End Sub
+        restoresSaveLocations()
 
         ' Edit from the list's menu, change the subject, save with the lower button.
         Form.TxbSubject.Text = ""
@@ -35,12 +44,7 @@ Public Class EventTests
         Click(Form.Button3)
         Assert.Equal("Task Updated!", Answerer.Messages.Last)
         Assert.Equal("All users", Setting("subject", "daily.config"))
-        ' Restore brings the stored save locations back while a task is edited.
-        Form.ChkSaveLocal.Checked = False
-        Form.TxbLocalPath.Text = ""
-        Click(Form.BtnRestore)
-        Assert.True(Form.ChkSaveLocal.Checked)
-        Assert.Equal("/srv/reports", Form.TxbLocalPath.Text)
+        restoresSaveLocations()
 
         ' The task runs the engine from the program's folder.
         Dim logsBefore As String = RunLogText()

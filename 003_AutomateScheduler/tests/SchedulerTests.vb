@@ -29,7 +29,7 @@ Public Class SchedulerTests
         Ctl(Of DateTimePicker)("dateTimePickerTriggerTime").Value = New Date(2026, 1, 5, 9, 30, 0)
         Ctl(Of CheckBox)("CheckBox2").Checked = True
         Form.ComboBox1.SelectedItem = "15 min"
-        Form.ComboBox2.SelectedItem = "1 hour"
+        Form.ComboBox2.SelectedItem = "Indefinitely"
         Schedule("DailyReport", "daily.config", "tabPageDaily")
         Form.ComboBox1.SelectedItem = "1 hour"
         Form.ComboBox2.SelectedItem = "1 day"
@@ -47,7 +47,7 @@ Public Class SchedulerTests
             Dim tasks As TaskCollection = service.GetFolder("Elneren").Tasks
             Dim daily = CType(tasks("DailyReport").Definition.Triggers(0), DailyTrigger)
             Assert.Equal(New Date(2026, 1, 5, 9, 30, 0), daily.StartBoundary)
-            Assert.Equal(TimeSpan.FromMinutes(15), daily.Repetition.Interval)
+            Assert.Equal({TimeSpan.FromMinutes(15), TimeSpan.Zero}, {daily.Repetition.Interval, daily.Repetition.Duration})
             Dim weekly = CType(tasks("WeeklyReport").Definition.Triggers(0), WeeklyTrigger)
             Assert.Equal(DaysOfTheWeek.Monday Or DaysOfTheWeek.Friday, weekly.DaysOfWeek)
             Assert.Equal(TimeSpan.FromDays(1), weekly.Repetition.Duration)

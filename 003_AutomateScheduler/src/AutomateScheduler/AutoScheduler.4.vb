@@ -27,14 +27,15 @@ Partial Public Class AutoScheduler
         Dim ReTrigger As DailyTrigger = Nothing
         trigger.StartBoundary = dateTimePickerStartDate.Value.Date + TriggerTime
         Dim rInterval As TimeSpan
-        ' Repetition is applied only when CheckBox2 is checked. If the interval exceeds the
-        ' duration, an ApplicationException is thrown after StartBoundary and Repetition have
-        ' already been written to the caller's trigger.
+        ' Repetition is applied only when CheckBox2 is checked. A zero duration ("Indefinitely")
+        ' repeats without end; if the interval exceeds any other duration, an ApplicationException
+        ' is thrown after StartBoundary and Repetition have already been written to the caller's
+        ' trigger.
         If (CheckBox2.Checked = True) Then
             trigger.Repetition.Interval = RepeaterGet()
             trigger.Repetition.Duration = DurationGet()
             rInterval = trigger.Repetition.Interval
-            If (rInterval <= trigger.Repetition.Duration) Then
+            If (rInterval <= trigger.Repetition.Duration OrElse trigger.Repetition.Duration = TimeSpan.Zero) Then
 
             Else
                 Throw New ApplicationException("Repetition value must be less than or equal to the duration")
@@ -74,7 +75,7 @@ Partial Public Class AutoScheduler
             trigger.Repetition.Duration = DurationGet()
             rInterval = trigger.Repetition.Interval
             duration = trigger.Repetition.Duration
-            If (rInterval <= duration) Then
+            If (rInterval <= duration OrElse duration = TimeSpan.Zero) Then
 
             Else
                 Throw New ApplicationException("Repetition value must be less than or equal to the duration")
@@ -131,7 +132,7 @@ Partial Public Class AutoScheduler
             trigger.Repetition.Duration = DurationGet()
             rInterval = trigger.Repetition.Interval
             duration = trigger.Repetition.Duration
-            If (rInterval <= duration) Then
+            If (rInterval <= duration OrElse duration = TimeSpan.Zero) Then
 
             Else
                 Throw New ApplicationException("Repetition value must be less than or equal to the duration")
@@ -190,7 +191,7 @@ Partial Public Class AutoScheduler
             trigger.Repetition.Duration = DurationGet()
             rInterval = trigger.Repetition.Interval
             duration = trigger.Repetition.Duration
-            If (rInterval <= duration) Then
+            If (rInterval <= duration OrElse duration = TimeSpan.Zero) Then
 
             Else
                 Throw New ApplicationException("Repetition value must be less than or equal to the duration")

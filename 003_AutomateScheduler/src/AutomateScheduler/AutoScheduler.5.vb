@@ -80,7 +80,7 @@ Partial Public Class AutoScheduler
 
     End Sub
     Public Function SetControl(key As String) As Object
-        Return _configReader.GetSetting(key, ThisFilePathToUpdate)
+        Return _configReader.GetSetting(key, ReportFile())
     End Function
 
     Private Sub LoadEmailSettings()
@@ -200,8 +200,8 @@ Partial Public Class AutoScheduler
     End Sub
 
     Private Sub RefreshSaveLocationSettings()
-        If _configReader.GetSetting("SaveLocation", ThisFilePathToUpdate) IsNot Nothing Then ' settings for LocationToSaveFile setting is present.
-            If _configReader.GetSetting("SaveLocation", ThisFilePathToUpdate).ToLower = "true" Then
+        If _configReader.GetSetting("SaveLocation", ReportFile()) IsNot Nothing Then ' settings for LocationToSaveFile setting is present.
+            If _configReader.GetSetting("SaveLocation", ReportFile()).ToLower = "true" Then
 
                 ChkSaveLocations.Checked = True
 
