@@ -62,7 +62,7 @@ Public Class EngineTests
         Dim weekly As String = RunExe("Weekly")
         Assert.Contains("We Are Assinging Type Of Export File :Table_", weekly)
         Assert.Contains("Attributes To Read : cn,sn,mail", weekly)
-        ' Mono's Domain.GetDomain is not implemented, so the run ends at the domain.
+        ' Mono's DirectoryContext constructor is not implemented, so the run ends at the domain.
         Assert.Contains("Cant not Connect To Domain", weekly)
         Assert.Contains("Cant not Connect To Domain", File.ReadAllText(Directory.GetFiles(ScheduleAutomation.RunLogPath.Replace("\", "/"), "RunLog_*").Max))
     End Sub

@@ -50,7 +50,10 @@ Public Class AutoEngine
     ''' </summary>
     Public Shared Sub GetPolicyOfDomain(ByVal domain As String)
         For Each policy As String In {"minPwdLength", "maxPwdAge", "minPwdAge", "pwdHistoryLength", "lockoutThreshold"}
-            FlowLogger.FlowThis(domain & " " & policy & " : " & CStr(DomainState.DomainRootElement.Properties(policy).Value))
+            Dim value As Object = DomainState.DomainRootElement.Properties(policy).Value
+            ' maxPwdAge and minPwdAge come as COM large integers (IADsLargeInteger): their 64-bit number.
+            If value IsNot Nothing AndAlso System.Runtime.InteropServices.Marshal.IsComObject(value) Then value = (CLng(value.HighPart) << 32) Or (CLng(value.LowPart) And &HFFFFFFFFL)
+            FlowLogger.FlowThis(domain & " " & policy & " : " & CStr(value))
         Next
     End Sub
 

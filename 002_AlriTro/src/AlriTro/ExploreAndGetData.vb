@@ -15,6 +15,8 @@ Public Class ExploreAndGetData
             Readtable.Columns.Add(attribute, GetType(String))
         Next
         Using searcher As New DirectorySearcher(DomainState.DomainRootElement, AutoEngine.LdapFilter, AutoEngine.MyAttributes.ToArray(), SearchScope.Subtree)
+            ' A page size makes the server send every entry, page by page, past its own size limit.
+            searcher.PageSize = 1000
             For Each result As SearchResult In searcher.FindAll()
                 Dim row As DataRow = Readtable.NewRow()
                 For Each attribute As String In AutoEngine.MyAttributes
