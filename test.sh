@@ -17,7 +17,7 @@ if [ -z "${DISPLAY:-}" ]; then
   xvfb=$!
   trap 'kill $xvfb 2>/dev/null' EXIT
   export DISPLAY=:97
-  sleep 1
+  for i in $(seq 50); do [ -e /tmp/.X11-unix/X97 ] && break; sleep 0.2; done
 fi
 passed=0; failed=0
 for proj in "$here"/0*/tests/*.vbproj; do
