@@ -78,7 +78,7 @@ Public Class ReportBuilderTests
                 picker.Button1.PerformClick()
             End Using
         Next
-        Assert.Equal({"(&(action<>0)(type<>1)(type<>2)(bad_attempts<>0))", "(&(action<>0)(type<>1)(type<>2)(bad_attempts=0))"}, parameters.GetValues("ldap_filter"))
+        Assert.Equal({"(&(action<>0)(type<>1)(type<>2)(bad_attempts=0))", "(&(action<>0)(type<>1)(type<>2)(bad_attempts<>0))"}, parameters.GetValues("ldap_filter"))
     End Sub
 
     <Fact>

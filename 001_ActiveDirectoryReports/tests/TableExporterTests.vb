@@ -39,6 +39,10 @@ Public Class TableExporterTests
         Assert.Equal(4, html.Count(Function(line) line = "<Row>"))
         Assert.Contains("<Cell><Data ss:Type=""String"">semi;colon</Data></Cell>", html)
         Assert.Equal("--boundary--", html(html.Length - 2))
+        Dim markup As DataTable = Accounts()
+        markup.Rows(0)("name") = "R&D <lab>"
+        TableExporter.SaveTableAsHtml(markup, Work & "m.html")
+        Assert.Contains("<Cell><Data ss:Type=""String"">R&amp;D &lt;lab&gt;</Data></Cell>", File.ReadAllLines(Work & "m.html"))
         TableExporter.SaveTableAsStyledHtml(Accounts(), Work & "s.html")
         Dim styled As String() = File.ReadAllLines(Work & "s.html")
         Assert.Equal({"Separator=;[Header_Numbers]", "Separator=;[Data]", "Separator=;[Header_Numbers]"}, styled.Where(Function(line) line.StartsWith("Separator=")))

@@ -40,7 +40,7 @@ Module TableExporter
             For Each column As System.Data.DataColumn In table.Columns
                 createSql += QuoteName(name:=RemoveCarriageReturns(text:=column.ColumnName))
                 Select Case column.DataType.Name
-                    Case "Int16", "Int32", "Int64", "float", "double", "decimal"
+                    Case "Int16", "Int32", "Int64", "Single", "Double", "Decimal"
                         createSql += " NUMBER, "
                     Case "Boolean"
                         createSql += " YesNo, "
@@ -77,7 +77,7 @@ Module TableExporter
                     ' added in the same column order as columnList.
                     For Each column As System.Data.DataColumn In table.Columns
                         Select Case column.DataType.Name
-                            Case "Int16", "Int32", "Int64", "float", "double", "decimal"
+                            Case "Int16", "Int32", "Int64", "Single", "Double", "Decimal"
                                 adapter.InsertCommand.Parameters.Add(parameterName:="@" & RemoveCarriageReturns(text:=column.ColumnName), oleDbType:=System.Data.OleDb.OleDbType.Numeric, size:=100, sourceColumn:=RemoveCarriageReturns(text:=column.ColumnName))
                             Case "Boolean"
                                 adapter.InsertCommand.Parameters.Add(parameterName:="@" & RemoveCarriageReturns(text:=column.ColumnName), oleDbType:=System.Data.OleDb.OleDbType.Boolean, size:=100, sourceColumn:=RemoveCarriageReturns(text:=column.ColumnName))
@@ -142,15 +142,15 @@ Module TableExporter
         writer.WriteLine(value:="--boundary")
         writer.WriteLine(value:="Content-Type: text/xml; charset=utf-8")
         writer.WriteLine(value:="Content-Transfer-Encoding: base64")
-        writer.WriteLine(value:="")
         writer.WriteLine(value:="Content-Location: file:///C:/styles.xml")
+        writer.WriteLine(value:="")
         writer.WriteLine(value:="PD94bWwgdmVyc2lvbj0iMS4wIj8+DQo8c3R5bGVzc2hlZXQgeG1sbnM9InVybjpzY2hlbWFzLW1pY3Jvc29mdC1jb206b2ZmaWNlOnNwcmVhZHNoZWV0IiB4bWxuczpzcD0iaHR0cDovL3NjaGVtYXMubWljcm9zb2Z0LmNvbS9zaGFyZXBvaW50LyI+DQogICAgIDxmb250cz4NCiAgICAgICAgPGZvbnQ+DQogICAgICAgICAgICA8c2l6ZSB2YWw9IjExIi8+DQogICAgICAgICAgICA8Y29sb3IgdGhlbWU9IjEiLz4NCiAgICAgICAgICAgIDxuYW1lIHZhbD0iQ2FsaWJyaSIvPg0KICAgICAgICAgICAgPGZhbWlseSB2YWw9IjIiLz4NCiAgICAgICAgICAgIDxzY2hlbWUgdmFsPSJtaW5vciIvPg0KICAgICAgICA8L2ZvbnQ+DQogICAgPC9mb250cz4NCiAgICAgPGZpbGxzPg0KICAgICAgICA8ZmlsbD4NCiAgICAgICAgICAgIDxwYXR0ZXJuRmlsbCBwYXR0ZXJuVHlwZT0ibm9uZSIvPg0KICAgICAgICA8L2ZpbGw+DQogICAgIDwvZmlsbHM+DQogICAgIDxib3JkZXJzPg0KICAgICAgICA8Ym9yZGVyPg0KICAgICAgICAgICAgPGxlZnQvPg0KICAgICAgICAgICAgPHJpZ2h0Lz4NCiAgICAgICAgICAgIDx0b3AvPg0KICAgICAgICAgICAgPGJvdHRvbS8+DQogICAgICAgICAgICA8ZGlhZ29uYWwvPg0KICAgICAgICA8L2JvcmRlcj4NCiAgICAgPC9ib3JkZXJzPg0KICAgICA8Y2VsbFhmcz4NCiAgICAgICAgPHhmIG51bUZtdElkPSIwIiBmb250SWQ9IjAiIGZpbGxJZD0iMCIgYm9yZGVySWQ9IjAiIGFwcGx5TnVtYmVyRm9ybWF0PSIwIiBhcHBseUNlbGxTdHlsZT0iMCIvPg0KICAgPC9jZWxsWGZzPg0KICAgICA8Y2VsbFN0eWxlcyBjb3VudD0iMSI+DQogICAgICAgIDxjZWxsU3R5bGUgeGZJZD0iMCIvPg0KICAgIDwvY2VsbFN0eWxlcz4NCjwvc3R5bGVzc2hlZXQ+")
         writer.WriteLine(value:="--boundary")
         writer.WriteLine(value:="")
         writer.WriteLine(value:="Content-Type: text/xml; charset=utf-8")
         writer.WriteLine(value:="Content-Transfer-Encoding: base64")
-        writer.WriteLine(value:="")
         writer.WriteLine(value:="Content-Location: file:///C:/sheet001.xml")
+        writer.WriteLine(value:="")
         writer.WriteLine(value:="PD94bWwgdmVyc2lvbj0iMS4wIj8+DQo8d29ya3NoZWV0IHhtbG5zPSJ1cm46c2NoZW1hcy1taWNyb3NvZnQtY29tOm9mZmljZTpzcHJlYWRzaGVldCIgeG1sbnM6c3A9Imh0dHA6Ly9zY2hlbWFzLm1pY3Jvc29mdC5jb20vc2hhcmVwb2ludC8iPg0KPHNoZWV0RGF0YT4=")
         writer.WriteLine(value:="")
         writer.WriteLine(value:="--boundary--")
@@ -170,7 +170,7 @@ Module TableExporter
             WriteHeader(writer:=writer)
             writer.WriteLine(value:="<Row>")
             For Each column As System.Data.DataColumn In table.Columns
-                writer.WriteLine(value:="<Cell><Data ss:Type=""String"">" & column.ColumnName & "</Data></Cell>")
+                writer.WriteLine(value:="<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(column.ColumnName) & "</Data></Cell>")
             Next
             writer.WriteLine(value:="</Row>")
             ' Every value is written as a String cell whatever the column type, and DBNull gives
@@ -179,7 +179,7 @@ Module TableExporter
             For Each row As System.Data.DataRow In table.Rows
                 writer.WriteLine(value:="<Row>")
                 For Each column As System.Data.DataColumn In table.Columns
-                    writer.WriteLine(value:="<Cell><Data ss:Type=""String"">" & row.Item(column:=column).ToString & "</Data></Cell>")
+                    writer.WriteLine(value:="<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(row.Item(column:=column).ToString) & "</Data></Cell>")
                 Next
                 writer.WriteLine(value:="</Row>")
             Next
@@ -270,9 +270,10 @@ Module TableExporter
                         writer.Write(value:=CDate(row.Item(column:=column)).ToString(format:=My.Computer.Info.InstalledUICulture.DateTimeFormat.SortableDateTimePattern))
                     Else
                         Dim cellText As String = row.Item(column:=column).ToString
-                        ' Only values that contain the separator are wrapped in quotes.
-                        If cellText.Contains(value:=";") Then
-                            writer.Write(value:="""" & row.Item(column:=column).ToString & """")
+                        ' Only values that contain the separator, a quote or a line break are wrapped
+                        ' in quotes, and their quotes are doubled.
+                        If cellText.Contains(value:=";") OrElse cellText.Contains(value:="""") OrElse cellText.Contains(value:=vbLf) OrElse cellText.Contains(value:=vbCr) Then
+                            writer.Write(value:="""" & cellText.Replace(oldValue:="""", newValue:="""""") & """")
                         Else
                             writer.Write(value:=row.Item(column:=column).ToString)
                         End If

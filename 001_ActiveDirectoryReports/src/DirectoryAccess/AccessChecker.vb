@@ -18,13 +18,13 @@ Public Class AccessChecker
                 Dim rule As System.DirectoryServices.ActiveDirectoryAccessRule
                 For Each rule In rules
                     If rule.ObjectType = objectTypeId Then
-                        If CompareIdentities(rule.IdentityReference.Value, "NT AUTHORITY\SYSTEM") = 0 Then
+                        If CompareIdentities(rule.IdentityReference.Value, "S-1-5-18") = 0 Then
                             If rule.AccessControlType <> System.Security.AccessControl.AccessControlType.Allow Then
                                 Return True
                             Else
                                 GoTo Quit
                             End If
-                        ElseIf CompareIdentities(rule.IdentityReference.Value, "BUILTIN\Account Operators") = 0 Then
+                        ElseIf CompareIdentities(rule.IdentityReference.Value, "S-1-5-32-548") = 0 Then
                             If rule.AccessControlType <> System.Security.AccessControl.AccessControlType.Allow Then
                                 Return True
                             Else

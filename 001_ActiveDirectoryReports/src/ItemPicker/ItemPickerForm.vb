@@ -11,9 +11,9 @@ Public Class ItemPickerForm
         Dim strLogical As String = If(ComboBox1.SelectedItem, String.Empty).ToString().Trim()
 
         If strLogical = My.Resources.Strings.Failure Then
-            MyServices.MyServicesHost.Forms.AttributeManager.Parameters.Add("ldap_filter", "(&(action<>0)(type<>1)(type<>2)(bad_attempts=0))")
-        ElseIf strLogical = My.Resources.Strings.Successful Then
             MyServices.MyServicesHost.Forms.AttributeManager.Parameters.Add("ldap_filter", "(&(action<>0)(type<>1)(type<>2)(bad_attempts<>0))")
+        ElseIf strLogical = My.Resources.Strings.Successful Then
+            MyServices.MyServicesHost.Forms.AttributeManager.Parameters.Add("ldap_filter", "(&(action<>0)(type<>1)(type<>2)(bad_attempts=0))")
         End If
 
         Me.Close()

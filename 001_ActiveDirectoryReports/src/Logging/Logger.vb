@@ -16,10 +16,10 @@ Public Class Logger
                 LogDetails(value, primaryName, fallbackName)
             Else
                 Dim message As String = CStr(value)
-                LogEntries.Add(String.Format(DateTime.Now.ToString() & Resources2.StringTable.GetString(3968) & message))
+                LogEntries.Add(DateTime.Now.ToString() & Resources2.StringTable.GetString(3968) & message)
             End If
         Catch ex As Exception
-            LogEntries.Add(String.Format(DateTime.Now.ToString() & Resources2.StringTable.GetString(4328) & ex.Message))
+            LogEntries.Add(DateTime.Now.ToString() & Resources2.StringTable.GetString(4328) & ex.Message)
         End Try
     End Sub
     Public Shared Sub LogDetails(item As Object, primaryName As String, fallbackName As String)
@@ -35,13 +35,13 @@ Public Class Logger
         ' LastMessage starts as Nothing, which equals "", so an empty first name writes no header.
         If Not name = LastMessage Then
             LastMessage = name
-            LogEntries.Add(String.Format(DateTime.Now.ToString() & Resources2.StringTable.GetString(4332) & LastMessage & Resources2.StringTable.GetString(4336)))
+            LogEntries.Add(DateTime.Now.ToString() & Resources2.StringTable.GetString(4332) & LastMessage & Resources2.StringTable.GetString(4336))
         End If
         ' Properties are read by late binding, so item must expose them at run time.
         If CallByName(item, Resources2.StringTable.GetString(4340), CallType.Get) <> "" Then
-            LogEntries.Add(String.Format(CStr(DateTime.Now.ToString() & Resources2.StringTable.GetString(3968) & CallByName(item, Resources2.StringTable.GetString(4344), CallType.Get))))
+            LogEntries.Add(CStr(DateTime.Now.ToString() & Resources2.StringTable.GetString(3968) & CallByName(item, Resources2.StringTable.GetString(4344), CallType.Get)))
         Else
-            LogEntries.Add(String.Format(CStr(DateTime.Now.ToString() & Resources2.StringTable.GetString(3968) & CallByName(item, Resources2.StringTable.GetString(660), CallType.Get))))
+            LogEntries.Add(CStr(DateTime.Now.ToString() & Resources2.StringTable.GetString(3968) & CallByName(item, Resources2.StringTable.GetString(660), CallType.Get)))
         End If
     End Sub
     Public Shared Sub AddSureDates(filterPart As String, value As String, label As String, dayOffset As Integer)
