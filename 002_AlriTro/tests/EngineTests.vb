@@ -121,7 +121,10 @@ Public Class EngineTests
         Dim bodyText As String = File.ReadAllText(withBody)
         Assert.StartsWith("Hello team", bodyText)
         Assert.Contains("<cn>Alan Turing</cn>", bodyText)
+        File.WriteAllText(Work & "export.xml", "<data/>")
         Assert.Equal(Work & "export.xml", engine.EmbeddedFilePath(".XML", Work & "export.xml", Work, False))
+        ' An .xml export that no step has written is not embedded; a Table_ copy is.
+        Assert.StartsWith(Work & "Table_", engine.EmbeddedFilePath(".xml", Work & "unwritten.xml", Work, False))
         Dim tableOnly As String = engine.EmbeddedFilePath(".csv", Work & "t.csv", Work, False)
         Assert.StartsWith(Work & "Table_", tableOnly)
         Assert.Contains("Grace Hopper", File.ReadAllText(tableOnly))
@@ -144,11 +147,20 @@ Public Class EngineTests
         Next
         Assert.Equal(3, ScheduleAutomation.Addlinks.Count)
         Assert.EndsWith("site/Docs/report.csv", ScheduleAutomation.Addlinks(2))
-        ' The same file again: the copies fail and say so in the links; the upload overwrites.
-        Invoke(engine, "SaveFileTo", Work & "report.csv")
+        ' The same file again, open in another program: the copies fail and say so in the links;
+        ' the upload only reads it, and overwrites.
+        File.WriteAllText(Work & "report.csv", "c;d")
+        Using reader As New FileStream(Work & "report.csv", FileMode.Open, FileAccess.Read, FileShare.Read)
+            Invoke(engine, "SaveFileTo", Work & "report.csv")
+        End Using
         Assert.StartsWith("File Was Not Saved :", ScheduleAutomation.Addlinks(3))
         Assert.StartsWith("File Was Not Saved :", ScheduleAutomation.Addlinks(4))
         Assert.StartsWith("File Location :", ScheduleAutomation.Addlinks(5))
+        Assert.Equal("c;d", File.ReadAllText(Work & "site/Docs/report.csv"))
+        ' A site that cannot be reached: the link says the upload failed.
+        Directory.Delete(Work & "site", True)
+        Invoke(engine, "SaveFileTo", Work & "report.csv")
+        Assert.StartsWith("Can not Upload File To SharePoint :", ScheduleAutomation.Addlinks(8))
     End Sub
 
     <Fact>
@@ -160,7 +172,7 @@ Public Class EngineTests
         ' folder has none.
         emailSettings.Save(AppDomain.CurrentDomain.BaseDirectory & "EmailSetting.xml")
         UseSettings("internalSenderEmailAddress", "reports@example.org", "externalSenderEmailAddress", "admins@example.org",
-                    "Self_Allow_Email_Body", "Weekly users", "Self_Allow_Email_IsHtmlBody", "false")
+                    "Self_Allow_Email_Subject", "Weekly report", "Self_Allow_Email_Body", "Weekly users", "Self_Allow_Email_IsHtmlBody", "false")
         File.WriteAllText(Work & "Table_report.csv", "Ada;Lovelace")
         File.WriteAllText(Work & "body.xml", "Body from the file")
         ScheduleAutomation.Addlinks.Add("File Location :/srv/reports/Table_report.csv")
@@ -169,6 +181,8 @@ Public Class EngineTests
         Invoke(New ScheduleAutomation(), "SendEmail", Work & "Table_report.csv", Work & "body.xml", True, True, True)
         ScheduleAutomation.WeAttach = False
         ScheduleAutomation.WeNotifyLink = False
+        ' No HTML flag in the settings counts as a plain body.
+        UseSettings("internalSenderEmailAddress", "reports@example.org", "externalSenderEmailAddress", "admins@example.org", "Self_Allow_Email_Body", "Weekly users")
         Invoke(New ScheduleAutomation(), "SendEmail", Work & "Table_report.csv", "", False, False, False)
         Dim received As List(Of String) = Nothing
         For attempt As Integer = 1 To 50
@@ -178,6 +192,7 @@ Public Class EngineTests
         Next
         Dim full As String = received.Single(Function(message) message.Contains("filename=Table_report.csv"))
         Assert.Contains("To: admins@example.org", full)
+        Assert.Contains("Subject: Weekly report", full)
         Assert.Contains("Body from the file", full)
         Assert.Contains("File Location :/srv/reports/Table_report.csv", full)
         Dim plain As String = received.Single(Function(message) Not message.Contains("filename=Table_report.csv"))

@@ -52,7 +52,18 @@ Public Class ExportDialogTests
             Assert.Equal(4, lines.Length)
             Assert.Equal(S(2328) & "cn" & S(2328) & S(2892) & "logonCount" & S(2328), lines(0))
             Assert.Equal(S(2328) & "Grace Hopper" & S(2892) & "12" & S(2328), lines(3))
-            Assert.False(dialog.WriteCsvFile(Work & "missing/t.csv", ExploreAndGetData.Readtable))
+            ' A filtered copy of three columns: its own rows, each column separated.
+            Dim filtered As DataTable = ExploreAndGetData.Readtable.Copy()
+            filtered.Columns.Add("mail")
+            filtered.Rows.RemoveAt(0)
+            filtered.Rows(1)("mail") = "hopper@example.org"
+            Assert.True(dialog.WriteCsvFile(Work & "f.csv", filtered))
+            Assert.Equal(S(2328) & "Grace Hopper" & S(2892) & "12" & S(2892) & "hopper@example.org" & S(2328), File.ReadAllLines(Work & "f.csv").Last)
+            Assert.Equal(3, File.ReadAllLines(Work & "f.csv").Length)
+            Using answerer As New DialogAnswerer
+                Assert.False(dialog.WriteCsvFile(Work & "missing/t.csv", ExploreAndGetData.Readtable))
+                Assert.Contains("missing", answerer.Messages.Single())
+            End Using
         End Using
     End Sub
 

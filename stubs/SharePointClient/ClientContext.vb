@@ -6,6 +6,7 @@ Imports System.IO
 Namespace Microsoft.SharePoint.Client
 
 Public Class ClientContext
+    Implements IDisposable
 
     Private ReadOnly _siteFolder As String
     Private ReadOnly _loaded As New List(Of ClientObject)
@@ -36,6 +37,9 @@ Public Class ClientContext
             loaded.Retrieve()
         Next
         _loaded.Clear()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
     End Sub
 
     Friend Function LocalPath(ByVal serverRelativeUrl As String) As String

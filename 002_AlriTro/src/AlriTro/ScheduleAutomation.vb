@@ -239,7 +239,8 @@ Public Class ScheduleAutomation
 
     ''' <summary>
     ''' Three outcomes: with a body, a new Body_ file holds table and text; without one, an .xml
-    ''' export is reused as is; otherwise a separate Table_ .xml copy is written to the temp folder.
+    ''' export already written is reused as is; otherwise a separate Table_ .xml copy is written to
+    ''' the temp folder.
     ''' </summary>
     Public Function EmbeddedFilePath(ByVal extentionOnly As String, ByVal exportfilepath As String, ByVal tempfilepath As String, ByVal includebody As Boolean) As String
         EmbeddedFilePath = ""
@@ -256,13 +257,15 @@ Public Class ScheduleAutomation
         Else
             Select Case extentionOnly.ToLower
                 Case ".xml"
-                    ' This reuses the export file, so it must already have been written by the
-                    ' attach or save step.
-                    EmbeddedFilePath = exportfilepath
+                    ' This reuses the export file when the attach or save step has written it;
+                    ' otherwise the Table_ copy below is written.
+                    If File.Exists(exportfilepath) Then
+                        EmbeddedFilePath = exportfilepath
 
-                    FlowThis("Embedded Location Html is here :" & EmbeddedFilePath)
+                        FlowThis("Embedded Location Html is here :" & EmbeddedFilePath)
 
-                    Exit Function
+                        Exit Function
+                    End If
 
             End Select
         End If
@@ -623,11 +626,11 @@ Public Class ScheduleAutomation
             enableSSL = GetTagValue("ssl", ConfigFile)
             internalSenderEmailAddress = AutoEngine.GetSetting("internalSenderEmailAddress")
             robotEmailAddress = AutoEngine.GetSetting("externalSenderEmailAddress")
-            Title = AutoEngine.GetSetting("UseHtmlFormatInBody")
+            Title = AutoEngine.GetSetting("Self_Allow_Email_Subject")
             Body = AutoEngine.GetSetting("Self_Allow_Email_Body")
-            ' A value that is not a boolean string makes CBool throw, and the Catch turns that
-            ' into a process exit.
-            UseHtmlFormatInBody = CBool(AutoEngine.GetSetting("Self_Allow_Email_IsHtmlBody"))
+            ' A missing value counts as False, as in HtmlTypeIsNeeded. Any other value that is not
+            ' a boolean string makes CBool throw, and the Catch turns that into a process exit.
+            UseHtmlFormatInBody = CBool(If(AutoEngine.GetSetting("Self_Allow_Email_IsHtmlBody"), "False"))
 
             ' insertCredential is True only when no username is configured.
             If userName <> "" Then

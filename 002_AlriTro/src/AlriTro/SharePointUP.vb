@@ -10,23 +10,24 @@ Namespace AlriTro
 
         Public Sub UploadFile(ByVal SiteName As String, ByVal SourceFile As String, ByVal TargetUrl As String, ByVal Cfilename As String)
             Try
-                Dim Cx As New Microsoft.SharePoint.Client.ClientContext(SiteName)
-                Dim MyWeb As Microsoft.SharePoint.Client.Web = Cx.Web
-                ' No separator is added, so TargetUrl must end with "/", e.g. "/Docs/" + "a.txt".
-                Dim TargetUrl__ As String = TargetUrl + Cfilename
-                Cx.Load(MyWeb)
-                ' Reaches the site before the source file is opened, so connection failures are
-                ' logged without touching the file.
-                Cx.ExecuteQuery()
-                Using fss As New System.IO.FileStream(SourceFile, FileMode.Open)
-                    ' True overwrites any existing file at that URL.
-                    Microsoft.SharePoint.Client.File.SaveBinaryDirect(Cx, TargetUrl__, fss, True)
+                Using Cx As New Microsoft.SharePoint.Client.ClientContext(SiteName)
+                    Dim MyWeb As Microsoft.SharePoint.Client.Web = Cx.Web
+                    ' No separator is added, so TargetUrl must end with "/", e.g. "/Docs/" + "a.txt".
+                    Dim TargetUrl__ As String = TargetUrl + Cfilename
+                    Cx.Load(MyWeb)
+                    ' Reaches the site before the source file is opened, so connection failures are
+                    ' logged without touching the file.
+                    Cx.ExecuteQuery()
+                    Using fss As New System.IO.FileStream(SourceFile, FileMode.Open, FileAccess.Read)
+                        ' True overwrites any existing file at that URL.
+                        Microsoft.SharePoint.Client.File.SaveBinaryDirect(Cx, TargetUrl__, fss, True)
+                    End Using
+                    FlowLogger.FlowThis(ResourceHost.ColumnNameTable.GetString(34196) & TargetUrl__)
                 End Using
-                FlowLogger.FlowThis(ResourceHost.ColumnNameTable.GetString(34196) & TargetUrl__)
             Catch ex As Exception
-                ' Failures are only logged, never rethrown, so the caller cannot tell whether the
-                ' upload succeeded.
+                ' Failures are logged and rethrown, so the caller knows the upload did not happen.
                 FlowLogger.FlowThis(ResourceHost.ColumnNameTable.GetString(34236) & ex.Message)
+                Throw
             End Try
         End Sub
 
@@ -34,6 +35,8 @@ Namespace AlriTro
             Dim Cx As New Microsoft.SharePoint.Client.ClientContext(ResourceHost.ColumnNameTable.GetString(34276))
             Dim MyWeb As Microsoft.SharePoint.Client.Web = Cx.Web
             Dim FolderTest = MyWeb.GetFolderByServerRelativeUrl(serverRelativeUrl)
+            Cx.Load(FolderTest)
+            Cx.ExecuteQuery()
             If Not FolderTest.ServerObjectIsNull.HasValue Then
                 Return Nothing
             End If

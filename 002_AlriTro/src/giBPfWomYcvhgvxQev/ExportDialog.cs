@@ -473,18 +473,16 @@ namespace giBPfWomYcvhgvxQev
 						}
 						streamWriter.WriteLine();
 						int firstRow = 0;
-						int lastRow = DataAccess.GetHolder().ResultTable.Rows.Count - 1;
-						// Rows come from the holder's ResultTable, not from the table argument, so
-						// the header and the data can come from different tables when the filtered
-						// view is in use.
+						int lastRow = table.Rows.Count - 1;
+						// Rows come from the table argument, as the header does, so the filtered
+						// view gives both.
 						for (int j = firstRow; j <= lastRow; j++)
 						{
-							DataRow dataRow = DataAccess.GetHolder().ResultTable.Rows[j];
-							// Each row is joined with one separator, then only the first
-							// occurrence is swapped for the separator that the header uses between
-							// columns.
+							DataRow dataRow = table.Rows[j];
+							// Each row is joined with one separator, then every occurrence is
+							// swapped for the separator that the header uses between columns.
 							string text = string.Join(StringTable.Get(2896), dataRow.ItemArray);
-							text = Strings.Replace(text, StringTable.Get(2896), StringTable.Get(2892), 1, 1, CompareMethod.Binary);
+							text = Strings.Replace(text, StringTable.Get(2896), StringTable.Get(2892), 1, -1, CompareMethod.Binary);
 							// A row that joins to an empty string is written as a fixed
 							// placeholder, so every data row still produces one quoted line.
 							text = ((!string.IsNullOrEmpty(text)) ? text.Replace(StringTable.Get(2720), StringTable.Get(2772)).Replace(StringTable.Get(2328), StringTable.Get(2332)) : StringTable.Get(2900));
@@ -495,8 +493,9 @@ namespace giBPfWomYcvhgvxQev
 					streamWriter.Close();
 				}
 			}
-			catch (Exception)
+			catch (Exception ex)
 			{
+				Interaction.MsgBox(ex.Message, MsgBoxStyle.Exclamation);
 				return false;
 			}
 			return true;
