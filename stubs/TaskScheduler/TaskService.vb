@@ -151,7 +151,8 @@ Public Class Task
     End Sub
 
     ''' <summary>
-    ''' Read from the task file once; a change to it is kept when it is registered again.
+    ''' Read from the task file once; a change to it is kept by RegisterChanges or when it is
+    ''' registered again.
     ''' </summary>
     Public ReadOnly Property Definition As TaskDefinition
         Get
@@ -160,6 +161,18 @@ Public Class Task
         End Get
     End Property
     Private _definition As TaskDefinition
+
+    ''' <summary>
+    ''' Writes the changed definition back to the task file; the record of its last run stays.
+    ''' </summary>
+    Public Sub RegisterChanges()
+        Dim previous As XElement = Load()
+        Dim task As XElement = Definition.ToXml()
+        For Each kept As String In {"LastRunTime", "ProcessId"}
+            If previous.Attribute(kept) IsNot Nothing Then task.SetAttributeValue(kept, previous.Attribute(kept).Value)
+        Next
+        task.Save(_file)
+    End Sub
 
     Public Property Enabled As Boolean
         Get

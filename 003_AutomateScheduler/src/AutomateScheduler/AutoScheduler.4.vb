@@ -321,14 +321,15 @@ Partial Public Class AutoScheduler
         ' is not joined to a domain. The text shown is in DOMAIN\MACHINE form.
         Dim accountname = System.DirectoryServices.ActiveDirectory.Domain.GetComputerDomain().Name + "\" + System.Environment.MachineName
         MsgBox("If you are specifying a remote folder/share, make sure that the computer account: " + accountname + " has read/write access to that folder", MsgBoxStyle.Information)
-        Dim flbr As FolderBrowserDialog = New FolderBrowserDialog()
-        flbr.RootFolder = Environment.SpecialFolder.MyComputer
-        flbr.Description = "Save Report Location"
-        ' Remotefileurl changes only on OK; Cancel keeps the previous path.
-        If flbr.ShowDialog() = DialogResult.OK Then
+        Using flbr As FolderBrowserDialog = New FolderBrowserDialog()
+            flbr.RootFolder = Environment.SpecialFolder.MyComputer
+            flbr.Description = "Save Report Location"
+            ' Remotefileurl changes only on OK; Cancel keeps the previous path.
+            If flbr.ShowDialog() = DialogResult.OK Then
 
-            Remotefileurl = flbr.SelectedPath
-        End If
+                Remotefileurl = flbr.SelectedPath
+            End If
+        End Using
 
     End Sub
 
@@ -381,6 +382,8 @@ Partial Public Class AutoScheduler
             TabControl1.SelectTab(TabTaskList)
             If (ListView1.Items.Count = 0) Then
                 lblreportname.Text = "No Scheduled Reports"
+                lblreportname.Visible = True
+                FlowLayoutPanel1.Visible = True
             Else
                 ListView1.Items(0).Selected = True
                 ListView1.Items(0).Focused = True
@@ -405,7 +408,7 @@ Partial Public Class AutoScheduler
             ' missing key leaves the checkbox unchanged.
             If (_configReader.GetSetting("SaveLocation", AppSettings.ConfigPath).ToLower() = "true") Then
                 ChkSaveLocations.Checked = True
-                ChkEnableEmail.Checked = _configReader.GetSetting("SaveLocation", AppSettings.ConfigPath)
+                TableLayoutPanel2.Enabled = _configReader.GetSetting("SaveLocation", AppSettings.ConfigPath)
             Else
                 ChkSaveLocations.Checked = False
                 TableLayoutPanel2.Enabled = False
@@ -509,6 +512,7 @@ Partial Public Class AutoScheduler
                             oTask.Enabled = False
                             oTask.Definition.RegistrationInfo.Description =
                                 "This task was disabled because its arguments has been manually edited. Review the logfile for any argument errors of this task name. It is recommended that you remove this task and reschedule it."
+                            oTask.RegisterChanges()
                         Catch ex As Exception
                             MsgBox("Unable to access a task")
                         End Try

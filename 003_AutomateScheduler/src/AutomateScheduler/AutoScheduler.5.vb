@@ -170,18 +170,20 @@ Partial Public Class AutoScheduler
         Dim fBrowse As New FolderBrowserDialog
         Dim rOk As DialogResult
 
-        fBrowse.RootFolder = Environment.SpecialFolder.LocalizedResources
+        fBrowse.RootFolder = Environment.SpecialFolder.MyComputer
         fBrowse.Description = "Select Local Folder"
         rOk = fBrowse.ShowDialog
 
         If rOk = DialogResult.OK Then
             TxbLocalPath.Text = fBrowse.SelectedPath
         End If
+        Dim TempSource As String = Nothing
         Try
             Dim FilPath As String = fBrowse.SelectedPath
             Dim Temp As String = IO.Path.Combine(FilPath, "t.tmp")
 
-            IO.File.Move(IO.Path.GetTempFileName(), Temp)
+            TempSource = IO.Path.GetTempFileName()
+            IO.File.Move(TempSource, Temp)
 
             If System.IO.File.Exists(Temp) Then
                 System.IO.File.Delete(Temp)
@@ -191,6 +193,8 @@ Partial Public Class AutoScheduler
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+        Finally
+            If TempSource IsNot Nothing AndAlso IO.File.Exists(TempSource) Then IO.File.Delete(TempSource)
         End Try
 
     End Sub

@@ -66,7 +66,7 @@ Public Class EmailClient
             Catch ex As SmtpException
             End Try
         Catch ex As SmtpException
-            MessageBox.Show(Me, ex.Message)
+            MessageBox.Show(ex.Message)
         End Try
 
 

@@ -209,6 +209,7 @@ Public Class SMTP
                 End If
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+                Exit Sub
             End Try
         ElseIf txtpw.Text <> "" Then
             'Supply a password ,either workstation and domain account or just a workstation account
@@ -247,6 +248,7 @@ Public Class SMTP
                     innerText = ex.InnerException.Message
                 End If
                 MsgBox(ex.Message & vbNewLine & vbNewLine & innerText, MsgBoxStyle.Exclamation)
+                result.Dispose()
             End Try
         End If
     End Sub

@@ -136,8 +136,8 @@ Public Class SmtpConfigForm
             End If
 
         Catch ex As Exception
-            ' The error is shown here and not rethrown, so the caller still reports success.
-            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            ' Rethrown, so the caller shows the error and does not report success.
+            Throw
 
         End Try
 
@@ -234,6 +234,7 @@ Public Class SmtpConfigForm
             Catch ex As Exception
                 Me.Cursor = Cursors.Arrow
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+                Exit Sub
             End Try
 
         ElseIf PasswordTextBox.Text <> "" Then
@@ -250,7 +251,7 @@ Public Class SmtpConfigForm
         End If
 
         Try
-            emailMsg = CreateemailTest("AutomateScheduler EMail Test Message.", txtto.Text, "", "Yes thank you, everthing looks fine.\n\n" + vbCrLf + vbCrLf + "AutomateScheduler Team", isAttach, txtfrom.Text)
+            emailMsg = CreateemailTest("AutomateScheduler EMail Test Message.", txtto.Text, "", "Yes thank you, everthing looks fine." + vbCrLf + vbCrLf + "AutomateScheduler Team", isAttach, txtfrom.Text)
         Catch ex As Exception
             Me.Cursor = Cursors.Arrow
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
@@ -276,6 +277,7 @@ Public Class SmtpConfigForm
         Catch ex As Exception
 
             Me.Cursor = Cursors.Arrow
+            emailMsg.Dispose()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             AutomateScheduler.FlowLogger.FlowThis(ex.Message)
         End Try
