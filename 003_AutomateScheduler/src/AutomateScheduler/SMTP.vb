@@ -249,6 +249,8 @@ Public Class SMTP
                 End If
                 MsgBox(ex.Message & vbNewLine & vbNewLine & innerText, MsgBoxStyle.Exclamation)
                 result.Dispose()
+            Finally
+                smtpClient.Dispose()
             End Try
         End If
     End Sub

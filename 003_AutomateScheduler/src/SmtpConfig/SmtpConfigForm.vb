@@ -280,6 +280,8 @@ Public Class SmtpConfigForm
             emailMsg.Dispose()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             AutomateScheduler.FlowLogger.FlowThis(ex.Message)
+        Finally
+            SMTP.Dispose()
         End Try
 
     End Sub
