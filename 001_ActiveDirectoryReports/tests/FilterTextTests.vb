@@ -47,8 +47,8 @@ Public Class FilterTextTests
         Dim later As String = DateTime.Today.AddDays(60).ToUniversalTime.ToString("yyyyMMddHHmmss") & ".0Z"
         Assert.Equal(S(3564) & "whenCreated" & S(12480) & today & S(12616) & "whenCreated" & S(12472) & later & S(12124), Build(12636, "whenCreated"))
         Assert.Equal({0, 60}, Logger.SureDates.Skip(2).Select(Function(entry) entry.Item4))
-        ' The day count of the custom windows is MainForm.SyncRoot.
-        MainForm.SyncRoot = 45
+        ' The day count of the custom windows is MainForm.CustomDayCount.
+        MainForm.CustomDayCount = 45
         Assert.Equal(S(3564) & "pwdLastSet" & S(12472) & DateTime.Today.AddDays(-45).ToFileTimeUtc & S(12124), Build(12672, "pwdLastSet"))
         Assert.Equal(-45, Logger.SureDates.Last.Item4)
     End Sub

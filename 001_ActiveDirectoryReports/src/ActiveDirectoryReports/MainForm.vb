@@ -1088,10 +1088,9 @@ Partial Public Class MainForm
     ''' </summary>
     Public SelectedAttributes As String()
     ''' <summary>
-    ''' A SyncLock on this field throws ArgumentNullException until it is assigned an object. Every
-    ''' lock that guards the same shared data must use this same instance.
+    ''' The day count of the custom relative-date comparisons in BuildFilterText.
     ''' </summary>
-    Public Shared SyncRoot As Object
+    Public Shared CustomDayCount As Object
     Public ClipboardText As String
     ''' <summary>
     ''' This field keeps pointing at the item even after the item is disposed, so check IsDisposed
