@@ -64,7 +64,7 @@ Module TableExporter
             ' then "(?,?) ".
             valueList = valueList.Remove(startIndex:=valueList.Length - 1, count:=1)
             valueList += ") "
-            Using createCommand As New System.Data.OleDb.OleDbCommand(cmdText:=createSql.ToString, connection:=connection)
+            Using createCommand As New System.Data.OleDb.OleDbCommand(cmdText:=createSql, connection:=connection)
                 createCommand.ExecuteNonQuery()
             End Using
             ' The sheet was only just created, so this fill brings back its columns and no rows.
@@ -72,7 +72,7 @@ Module TableExporter
             Using adapter As New System.Data.OleDb.OleDbDataAdapter(selectCommandText:="SELECT * FROM " & QuoteName(name:=table.TableName) & ";", selectConnection:=connection)
                 Using exportSet As New System.Data.DataSet
                     adapter.Fill(dataSet:=exportSet, srcTable:=table.TableName)
-                    adapter.InsertCommand = New System.Data.OleDb.OleDbCommand(cmdText:="INSERT INTO " & QuoteName(name:=table.TableName) & " " & columnList.ToString & " VALUES " & valueList.ToString, connection:=connection)
+                    adapter.InsertCommand = New System.Data.OleDb.OleDbCommand(cmdText:="INSERT INTO " & QuoteName(name:=table.TableName) & " " & columnList & " VALUES " & valueList, connection:=connection)
                     ' OLE DB binds "?" placeholders by position, not by name. Parameters must be
                     ' added in the same column order as columnList.
                     For Each column As System.Data.DataColumn In table.Columns
