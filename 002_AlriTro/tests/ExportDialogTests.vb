@@ -1,6 +1,6 @@
 Imports System.Reflection
 Imports AlriTro
-Imports giBPfWomYcvhgvxQev
+Imports ExportScreen
 
 Public Class ExportDialogTests
 
@@ -69,13 +69,13 @@ Public Class ExportDialogTests
 
     <Fact>
     Public Sub FormatWritersWriteHtmlXmlAndText()
-        ExportWriter.WriteFormatA(ExploreAndGetData.Readtable, Work & "a.html")
+        ExportWriter.WriteHtmlFile(ExploreAndGetData.Readtable, Work & "a.html")
         Assert.Contains("<Cell><Data ss:Type=""String"">Alan Turing</Data></Cell>", File.ReadAllLines(Work & "a.html"))
-        ExportWriter.WriteFormatB(ExploreAndGetData.Readtable, Work & "b.xml")
+        ExportWriter.WriteXmlFile(ExploreAndGetData.Readtable, Work & "b.xml")
         Dim back As New DataSet()
         back.ReadXml(Work & "b.xml")
         Assert.Equal(12, back.Tables(0).Rows(2)("logonCount"))
-        ExportWriter.WriteFormatC(ExploreAndGetData.Readtable, Work & "c.txt")
+        ExportWriter.WriteTextFile(ExploreAndGetData.Readtable, Work & "c.txt")
         Assert.Contains("Ada Lovelace" & Environment.NewLine & "Alan Turing", File.ReadAllText(Work & "c.txt"))
     End Sub
 

@@ -1,6 +1,6 @@
 // Stand-in for the dialog's hidden string table, whose data is not here: a text reads as a
 // placeholder that only names its entry, and a switch reads as an open gate. Nothing is decoded.
-namespace giBPfWomYcvhgvxQev
+namespace ExportScreen
 {
 	internal static class StringTable
 	{

@@ -12,7 +12,7 @@ using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 
-namespace giBPfWomYcvhgvxQev
+namespace ExportScreen
 {
 	[DesignerGenerated]
 	public class ExportDialog : Form
@@ -85,44 +85,44 @@ namespace giBPfWomYcvhgvxQev
 				SuspendLayout();
 				RadioButton1.AutoSize = true;
 				RadioButton1.FlatStyle = FlatStyle.Flat;
-				Point location = (RadioButton1.Location = new Point(19, 27));
+				RadioButton1.Location = new Point(19, 27);
 				RadioButton1.Name = StringTable.Get(2776);
-				Size size = (RadioButton1.Size = new Size(130, 17));
+				RadioButton1.Size = new Size(130, 17);
 				RadioButton1.TabIndex = 0;
 				RadioButton1.TabStop = true;
 				RadioButton1.Text = StringTable.Get(2780);
 				RadioButton1.UseVisualStyleBackColor = true;
 				RadioButton2.AutoSize = true;
 				RadioButton2.FlatStyle = FlatStyle.Flat;
-				location = (RadioButton2.Location = new Point(19, 50));
+				RadioButton2.Location = new Point(19, 50);
 				RadioButton2.Name = StringTable.Get(2784);
-				size = (RadioButton2.Size = new Size(82, 17));
+				RadioButton2.Size = new Size(82, 17);
 				RadioButton2.TabIndex = 1;
 				RadioButton2.TabStop = true;
 				RadioButton2.Text = StringTable.Get(2788);
 				RadioButton2.UseVisualStyleBackColor = true;
 				Button1.FlatStyle = FlatStyle.Flat;
 				Button1.Font = new Font(StringTable.Get(1416), 9f, FontStyle.Regular, GraphicsUnit.Point, 0);
-				location = (Button1.Location = new Point(211, 276));
+				Button1.Location = new Point(211, 276);
 				Button1.Name = StringTable.Get(2792);
-				size = (Button1.Size = new Size(64, 28));
+				Button1.Size = new Size(64, 28);
 				Button1.TabIndex = 2;
 				Button1.Text = StringTable.Get(2796);
 				Button1.UseVisualStyleBackColor = true;
 				RadioButton3.AutoSize = true;
 				RadioButton3.FlatStyle = FlatStyle.Flat;
-				location = (RadioButton3.Location = new Point(19, 73));
+				RadioButton3.Location = new Point(19, 73);
 				RadioButton3.Name = StringTable.Get(2800);
-				size = (RadioButton3.Size = new Size(89, 17));
+				RadioButton3.Size = new Size(89, 17);
 				RadioButton3.TabIndex = 3;
 				RadioButton3.TabStop = true;
 				RadioButton3.Text = StringTable.Get(2804);
 				RadioButton3.UseVisualStyleBackColor = true;
 				RadioButton4.AutoSize = true;
 				RadioButton4.FlatStyle = FlatStyle.Flat;
-				location = (RadioButton4.Location = new Point(19, 96));
+				RadioButton4.Location = new Point(19, 96);
 				RadioButton4.Name = StringTable.Get(2808);
-				size = (RadioButton4.Size = new Size(46, 17));
+				RadioButton4.Size = new Size(46, 17);
 				RadioButton4.TabIndex = 4;
 				RadioButton4.TabStop = true;
 				RadioButton4.Text = StringTable.Get(2812);
@@ -134,15 +134,15 @@ namespace giBPfWomYcvhgvxQev
 				Panel1.Controls.Add(RadioButton1);
 				Panel1.Controls.Add(RadioButton3);
 				Panel1.Controls.Add(RadioButton2);
-				location = (Panel1.Location = new Point(23, 73));
+				Panel1.Location = new Point(23, 73);
 				Panel1.Name = StringTable.Get(2816);
-				size = (Panel1.Size = new Size(252, 178));
+				Panel1.Size = new Size(252, 178);
 				Panel1.TabIndex = 5;
 				RadioButton5.AutoSize = true;
 				RadioButton5.FlatStyle = FlatStyle.Flat;
-				location = (RadioButton5.Location = new Point(19, 119));
+				RadioButton5.Location = new Point(19, 119);
 				RadioButton5.Name = StringTable.Get(2820);
-				size = (RadioButton5.Size = new Size(45, 17));
+				RadioButton5.Size = new Size(45, 17);
 				RadioButton5.TabIndex = 5;
 				RadioButton5.TabStop = true;
 				RadioButton5.Text = StringTable.Get(2824);
@@ -150,24 +150,24 @@ namespace giBPfWomYcvhgvxQev
 				Label34.AutoSize = true;
 				Label34.Font = new Font(StringTable.Get(1416), 12f, FontStyle.Regular, GraphicsUnit.Point, 0);
 				Label34.ForeColor = Color.Black;
-				location = (Label34.Location = new Point(77, 43));
+				Label34.Location = new Point(77, 43);
 				Label34.Name = StringTable.Get(2828);
-				size = (Label34.Size = new Size(171, 20));
+				Label34.Size = new Size(171, 20);
 				Label34.TabIndex = 168;
 				Label34.Text = StringTable.Get(2832);
 				PictureBox8.BackgroundImage = (Image)componentResourceManager.GetObject(StringTable.Get(2836));
 				PictureBox8.BackgroundImageLayout = ImageLayout.Center;
 				PictureBox8.Image = (Image)componentResourceManager.GetObject(StringTable.Get(2840));
 				PictureBox8.InitialImage = null;
-				location = (PictureBox8.Location = new Point(23, 30));
+				PictureBox8.Location = new Point(23, 30);
 				PictureBox8.Name = StringTable.Get(2844);
-				size = (PictureBox8.Size = new Size(48, 37));
+				PictureBox8.Size = new Size(48, 37);
 				PictureBox8.TabIndex = 167;
 				PictureBox8.TabStop = false;
-				SizeF autoScaleDimensions = (this.AutoScaleDimensions = new SizeF(6f, 13f));
+				AutoScaleDimensions = new SizeF(6f, 13f);
 				AutoScaleMode = AutoScaleMode.Font;
 				BackColor = SystemColors.InactiveBorder;
-				size = (base.ClientSize = new Size(311, 326));
+				ClientSize = new Size(311, 326);
 				this.Controls.Add(Label34);
 				this.Controls.Add(PictureBox8);
 				this.Controls.Add(Panel1);
@@ -329,30 +329,17 @@ namespace giBPfWomYcvhgvxQev
 			{
 				return;
 			}
-			IEnumerator enumerator = default(IEnumerator);
 			bool noneChecked = false;
-			try
+			// Every control in Panel1 is cast to RadioButton, so adding any other control type
+			// to the panel makes this cast throw.
+			foreach (RadioButton radioButton in Panel1.Controls)
 			{
-				// Every control in Panel1 is cast to RadioButton, so adding any other control type
-				// to the panel makes this cast throw.
-				enumerator = Panel1.Controls.GetEnumerator();
-				while (enumerator.MoveNext())
+				if (radioButton.Checked)
 				{
-					RadioButton radioButton = (RadioButton)enumerator.Current;
-					if (radioButton.Checked)
-					{
-						noneChecked = false;
-						break;
-					}
-					noneChecked = true;
+					noneChecked = false;
+					break;
 				}
-			}
-			finally
-			{
-				if (enumerator is IDisposable disposable)
-				{
-					disposable.Dispose();
-				}
+				noneChecked = true;
 			}
 			// The flag is set only after an unchecked button is seen, so an empty panel leaves it
 			// false and no warning is shown.
@@ -384,7 +371,7 @@ namespace giBPfWomYcvhgvxQev
 				// so a name left from an earlier use of this shared dialog is reused after Cancel.
 				SaveFileDialog1.ShowDialog();
 				// The Excel branch never offers to open the file, unlike the other formats.
-				if (Operators.CompareString(SaveFileDialog1.FileName, "", TextCompare: false) == 0)
+				if (string.IsNullOrEmpty(SaveFileDialog1.FileName))
 				{
 					return;
 				}
@@ -399,7 +386,7 @@ namespace giBPfWomYcvhgvxQev
 				saveFileDialog2.RestoreDirectory = true;
 				if (saveFileDialog2.ShowDialog() == DialogResult.OK)
 				{
-					ExportWriter.WriteFormatA(exportTable, saveFileDialog2.FileName);
+					ExportWriter.WriteHtmlFile(exportTable, saveFileDialog2.FileName);
 					OpenExportedFile(saveFileDialog2);
 				}
 			}
@@ -412,7 +399,7 @@ namespace giBPfWomYcvhgvxQev
 				saveFileDialog3.RestoreDirectory = true;
 				if (saveFileDialog3.ShowDialog() == DialogResult.OK)
 				{
-					ExportWriter.WriteFormatB(exportTable, saveFileDialog3.FileName);
+					ExportWriter.WriteXmlFile(exportTable, saveFileDialog3.FileName);
 					OpenExportedFile(saveFileDialog3);
 				}
 			}
@@ -425,7 +412,7 @@ namespace giBPfWomYcvhgvxQev
 				saveFileDialog4.RestoreDirectory = true;
 				if (saveFileDialog4.ShowDialog() == DialogResult.OK)
 				{
-					ExportWriter.WriteFormatC(exportTable, saveFileDialog4.FileName);
+					ExportWriter.WriteTextFile(exportTable, saveFileDialog4.FileName);
 					OpenExportedFile(saveFileDialog4);
 				}
 			}
@@ -456,9 +443,8 @@ namespace giBPfWomYcvhgvxQev
 					// catch below then turns that into a false result.
 					checked
 					{
-						int firstColumn = 0;
 						int lastColumn = table.Columns.Count - 1;
-						for (int i = firstColumn; i <= lastColumn; i++)
+						for (int i = 0; i <= lastColumn; i++)
 						{
 							if (i == 0)
 							{
@@ -472,11 +458,10 @@ namespace giBPfWomYcvhgvxQev
 							}
 						}
 						streamWriter.WriteLine();
-						int firstRow = 0;
 						int lastRow = table.Rows.Count - 1;
 						// Rows come from the table argument, as the header does, so the filtered
 						// view gives both.
-						for (int j = firstRow; j <= lastRow; j++)
+						for (int j = 0; j <= lastRow; j++)
 						{
 							DataRow dataRow = table.Rows[j];
 							// Each row is joined with one separator, then every occurrence is
@@ -510,10 +495,10 @@ namespace giBPfWomYcvhgvxQev
 			// This uses a freshly constructed holder rather than exportTable, so the sheet
 			// reflects whatever a new DataHolder contains.
 			DataHolder holder = new DataHolder();
-			object application = RuntimeHelpers.GetObjectValue(Interaction.CreateObject(StringTable.Get(2904)));
+			object application = Interaction.CreateObject(StringTable.Get(2904));
 			NewLateBinding.LateCall(NewLateBinding.LateGet(application, null, StringTable.Get(2908), new object[0], null, null, null), null, StringTable.Get(2912), new object[0], null, null, null, IgnoreReturn: true);
-			object workbook = RuntimeHelpers.GetObjectValue(NewLateBinding.LateGet(application, null, StringTable.Get(2916), new object[0], null, null, null));
-			object sheet = RuntimeHelpers.GetObjectValue(NewLateBinding.LateGet(workbook, null, StringTable.Get(2920), new object[0], null, null, null));
+			object workbook = NewLateBinding.LateGet(application, null, StringTable.Get(2916), new object[0], null, null, null);
+			object sheet = NewLateBinding.LateGet(workbook, null, StringTable.Get(2920), new object[0], null, null, null);
 			// Automation cells are 1-based, so row and column start at 1 and the column resets to
 			// 1 after each row.
 			int row = 1;
@@ -532,51 +517,34 @@ namespace giBPfWomYcvhgvxQev
 				}
 				row++;
 				column = 1;
-				IEnumerator enumerator = default(IEnumerator);
-				try
+				foreach (DataRow dataRow in holder.ResultTable.Rows)
 				{
-					enumerator = holder.ResultTable.Rows.GetEnumerator();
-					while (enumerator.MoveNext())
+					int lastItem = dataRow.ItemArray.Length - 1;
+					for (int j = 0; j <= lastItem; j++)
 					{
-						DataRow dataRow = (DataRow)enumerator.Current;
-						int firstItem = 0;
-						int lastItem = dataRow.ItemArray.Length - 1;
-						for (int j = firstItem; j <= lastItem; j++)
-						{
-							string text = dataRow[j].ToString();
-							NewLateBinding.LateSet(sheet, null, StringTable.Get(2924), new object[3] { row, column, text }, null, null);
-							column++;
-						}
-						row++;
-						column = 1;
+						string text = dataRow[j].ToString();
+						NewLateBinding.LateSet(sheet, null, StringTable.Get(2924), new object[3] { row, column, text }, null, null);
+						column++;
 					}
+					row++;
+					column = 1;
 				}
-				finally
-				{
-					if (enumerator is IDisposable disposable)
-					{
-						disposable.Dispose();
-					}
-				}
-				object target = workbook;
-				string name = StringTable.Get(2928);
-				object[] array = new object[1] { fileName };
-				object[] arguments = array;
+				object[] arguments = new object[1] { fileName };
 				// The copy-back flag lets the late-bound call write back a changed file name
 				// argument, which is then converted back to a string.
 				bool[] copyBack = new bool[1] { true };
-				NewLateBinding.LateCall(target, null, name, arguments, null, null, copyBack, IgnoreReturn: true);
+				NewLateBinding.LateCall(workbook, null, StringTable.Get(2928), arguments, null, null, copyBack, IgnoreReturn: true);
 				if (copyBack[0])
 				{
-					fileName = (string)Conversions.ChangeType(RuntimeHelpers.GetObjectValue(array[0]), typeof(string));
+					fileName = (string)Conversions.ChangeType(arguments[0], typeof(string));
 				}
 				NewLateBinding.LateCall(NewLateBinding.LateGet(application, null, StringTable.Get(2908), new object[0], null, null, null), null, StringTable.Get(2932), new object[0], null, null, null, IgnoreReturn: true);
 				NewLateBinding.LateCall(application, null, StringTable.Get(2936), new object[0], null, null, null, IgnoreReturn: true);
 				// Sheet, workbook and application are released in that order, from child to
 				// parent, after the application is told to close.
-				ReleaseObject(RuntimeHelpers.GetObjectValue(sheet));
-				ReleaseObject(RuntimeHelpers.GetObjectValue(workbook));
-				ReleaseObject(RuntimeHelpers.GetObjectValue(application));
+				ReleaseObject(sheet);
+				ReleaseObject(workbook);
+				ReleaseObject(application);
 			}
 		}
 
@@ -584,7 +552,7 @@ namespace giBPfWomYcvhgvxQev
 		{
 			try
 			{
-				Marshal.ReleaseComObject(RuntimeHelpers.GetObjectValue(comObject));
+				Marshal.ReleaseComObject(comObject);
 				comObject = null;
 			}
 			catch (Exception)
@@ -605,9 +573,7 @@ namespace giBPfWomYcvhgvxQev
 			// this point do not reach the export.
 			if (ExportWriter.UseFilteredView)
 			{
-				DataView view = DataAccess.GetHolder().GetView(DataAccess.GetHolder().ResultTable);
-				DataTable table = view.ToTable();
-				return table;
+				return DataAccess.GetHolder().GetView(DataAccess.GetHolder().ResultTable).ToTable();
 			}
 			return DataAccess.GetHolder().ResultTable;
 		}

@@ -1,7 +1,7 @@
 using System.Data;
 using System.IO;
 
-namespace giBPfWomYcvhgvxQev
+namespace ExportScreen
 {
 	/// <summary>
 	/// The engine's data as the dialog reaches it: the result table of the last directory query
@@ -40,24 +40,24 @@ namespace giBPfWomYcvhgvxQev
 	}
 
 	/// <summary>
-	/// The dialog's three file formats, written by the report builder's and the engine's writers:
-	/// A is HTML, B is XML, C is the text report.
+	/// The dialog's HTML, XML and text report files, written by the report builder's and the
+	/// engine's writers.
 	/// </summary>
 	internal static class ExportWriter
 	{
 		public static bool UseFilteredView;
 
-		public static void WriteFormatA(DataTable table, string path)
+		public static void WriteHtmlFile(DataTable table, string path)
 		{
 			DataExport.TableExporter.SaveTableAsHtml(table, path);
 		}
 
-		public static void WriteFormatB(DataTable table, string path)
+		public static void WriteXmlFile(DataTable table, string path)
 		{
 			AlriTro.FileWriter.WriteXMLFile(table, path);
 		}
 
-		public static void WriteFormatC(DataTable table, string path)
+		public static void WriteTextFile(DataTable table, string path)
 		{
 			AlriTro.FileWriter.WriteTextFile(table, path);
 		}
