@@ -415,12 +415,12 @@ Public Class ScheduleAutomation
 
     End Sub
 
-    Private Sub SaveFileTo(ByVal e As String)
+    Private Sub SaveFileTo(ByVal sourceFile As String)
 
 
         If AutoEngine.GetSetting("Allow_LocalNetwork") IsNot Nothing AndAlso AutoEngine.GetSetting("Allow_LocalNetwork").ToLower = "true" Then
             If AutoEngine.GetSetting("LocalNetworkPath1") IsNot Nothing AndAlso AutoEngine.GetSetting("LocalNetworkPath1") <> "" Then
-                UniversalCopy(True, False, False, e, WeNotifyLink)
+                UniversalCopy(True, False, False, sourceFile, WeNotifyLink)
             End If
         Else
 
@@ -428,14 +428,14 @@ Public Class ScheduleAutomation
 
         If AutoEngine.GetSetting("Allow_NetworkPath2") IsNot Nothing AndAlso AutoEngine.GetSetting("Allow_NetworkPath2").ToLower = "true" Then
             If AutoEngine.GetSetting("LocalNetworkPath2") IsNot Nothing AndAlso AutoEngine.GetSetting("LocalNetworkPath2") <> "" Then
-                UniversalCopy(False, True, False, e, WeNotifyLink)
+                UniversalCopy(False, True, False, sourceFile, WeNotifyLink)
             End If
         Else
 
         End If
         If SharePointIsNeed() Then
 
-            UniversalCopy(False, False, True, e, WeNotifyLink)
+            UniversalCopy(False, False, True, sourceFile, WeNotifyLink)
 
         Else
 
@@ -642,13 +642,11 @@ Public Class ScheduleAutomation
         End Try
 
         ' createSMTP is outside any Try, so its exceptions go to the Catch in RunEngine.
-        Smpt = New Net.Mail.SmtpClient
         Smpt = EmailNotification.createSMTP(Host, Port, enableSSL, insertCredential, userName, pass)
 
         '  This WAy send Email
         Try
-            Dim mailobject As Net.Mail.MailMessage = New Net.Mail.MailMessage
-            mailobject = EmailNotification.generateMailMessage(internalSenderEmailAddress, robotEmailAddress, Title, Body, AttachmentFileAbsolutePath, EmbeddedFileInBody, BodyFilePath, UseHtmlFormatInBody)
+            Dim mailobject As Net.Mail.MailMessage = EmailNotification.generateMailMessage(internalSenderEmailAddress, robotEmailAddress, Title, Body, AttachmentFileAbsolutePath, EmbeddedFileInBody, BodyFilePath, UseHtmlFormatInBody)
             Try
                 Smpt.Send(mailobject)
 

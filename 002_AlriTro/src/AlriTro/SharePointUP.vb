@@ -13,16 +13,16 @@ Namespace AlriTro
                 Using Cx As New Microsoft.SharePoint.Client.ClientContext(SiteName)
                     Dim MyWeb As Microsoft.SharePoint.Client.Web = Cx.Web
                     ' No separator is added, so TargetUrl must end with "/", e.g. "/Docs/" + "a.txt".
-                    Dim TargetUrl__ As String = TargetUrl + Cfilename
+                    Dim TargetFileUrl As String = TargetUrl + Cfilename
                     Cx.Load(MyWeb)
                     ' Reaches the site before the source file is opened, so connection failures are
                     ' logged without touching the file.
                     Cx.ExecuteQuery()
                     Using fss As New System.IO.FileStream(SourceFile, FileMode.Open, FileAccess.Read)
                         ' True overwrites any existing file at that URL.
-                        Microsoft.SharePoint.Client.File.SaveBinaryDirect(Cx, TargetUrl__, fss, True)
+                        Microsoft.SharePoint.Client.File.SaveBinaryDirect(Cx, TargetFileUrl, fss, True)
                     End Using
-                    FlowLogger.FlowThis(ResourceHost.ColumnNameTable.GetString(34196) & TargetUrl__)
+                    FlowLogger.FlowThis(ResourceHost.ColumnNameTable.GetString(34196) & TargetFileUrl)
                 End Using
             Catch ex As Exception
                 ' Failures are logged and rethrown, so the caller knows the upload did not happen.

@@ -5,43 +5,39 @@ Module DataProtectionHelper
 
     Public ProtectedPayload As String
     Public PlainPayload As String
-    Public Function EncodeBytesToBase64(e As Byte()) As String
-        Dim p As String = Convert.ToBase64String(e)
-        Return p
+    Public Function EncodeBytesToBase64(bytes As Byte()) As String
+        Return Convert.ToBase64String(bytes)
     End Function
 
-    Public Function ProtectString(e As String) As String
-        Dim p As Byte()
+    Public Function ProtectString(text As String) As String
+        Dim protectedBytes As Byte()
 
-        Dim q As Byte() = Encoding.UTF8.GetBytes(e)
-        Dim r As String = Convert.ToBase64String(q)
+        Dim textBytes As Byte() = Encoding.UTF8.GetBytes(text)
+        Dim textBase64 As String = Convert.ToBase64String(textBytes)
 
-        Dim s As Byte() = Convert.FromBase64String(r)
+        Dim original As Byte() = Convert.FromBase64String(textBase64)
 
         ' LocalMachine scope lets any account on this machine unprotect the result, but not
         ' another machine.
-        p = ProtectedData.Protect(s, Nothing, DataProtectionScope.LocalMachine)
+        protectedBytes = ProtectedData.Protect(original, Nothing, DataProtectionScope.LocalMachine)
 
-        Return Convert.ToBase64String(p)
+        Return Convert.ToBase64String(protectedBytes)
     End Function
 
-    Public Function UnprotectString(e As String) As String
+    Public Function UnprotectString(protectedText As String) As String
         Try
 
-            Dim p As Byte() = Convert.FromBase64String(e)
+            Dim protectedBytes As Byte() = Convert.FromBase64String(protectedText)
             ' Empty input returns "" without calling Unprotect.
-            If p.Count = 0 Then
+            If protectedBytes.Count = 0 Then
                 Return ""
             Else
-                Dim q As Byte() = ProtectedData.Unprotect(p, Nothing, DataProtectionScope.LocalMachine)
-                Dim r As String = Convert.ToBase64String(q)
+                Dim unprotectedBytes As Byte() = ProtectedData.Unprotect(protectedBytes, Nothing, DataProtectionScope.LocalMachine)
+                Dim unprotectedBase64 As String = Convert.ToBase64String(unprotectedBytes)
 
 
-                Dim s As Byte() = Convert.FromBase64String(r)
-                Dim t As String = Encoding.UTF8.GetString(s)
-
-
-                Return t
+                Dim textBytes As Byte() = Convert.FromBase64String(unprotectedBase64)
+                Return Encoding.UTF8.GetString(textBytes)
             End If
         Catch ex As Exception
             ' Bad Base64, null input or data from another machine all end here and return "", the
@@ -53,10 +49,10 @@ Module DataProtectionHelper
 
     Public Function GenerateRandomKey() As Byte()
         ' Upper bound 15 gives 16 bytes.
-        Dim e(15) As Byte
-        Dim p As New RNGCryptoServiceProvider()
-        p.GetBytes(e)
-        Return e
+        Dim key(15) As Byte
+        Dim generator As New RNGCryptoServiceProvider()
+        generator.GetBytes(key)
+        Return key
     End Function
 
 End Module
