@@ -5,6 +5,11 @@ Imports System.Windows.Forms
 
 Imports Microsoft.Win32.TaskScheduler
 Imports System.Xml.XPath
+Imports System.Collections.Generic
+Imports System.Security.AccessControl
+Imports System.Security.Principal
+Imports System.Web.Services.Protocols
+Imports Microsoft.Win32
 
 Namespace AutomateScheduler
 
@@ -172,5 +177,32 @@ Partial Public Class AutoScheduler
     Friend WithEvents button1 As System.Windows.Forms.Button
     Friend WithEvents button4 As System.Windows.Forms.Button
 
+
+    Private _configReader As New ConfigReader()
+    Public DayOfWeek As New Dictionary(Of String, Integer)()
+    Public WeekOccurrence As New Dictionary(Of String, Integer)()
+    Public MonthsOfTheYear As New Dictionary(Of String, Integer)()
+    Private _logBuilder As New StringBuilder()
+
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            ' Components are released only on an explicit Dispose; a finalizer call (disposing
+            ' False) must not touch managed objects.
+            If disposing AndAlso (Me._components IsNot Nothing) Then
+                Me._components.Dispose()
+            End If
+        Finally
+            ' Runs in Finally so the form's own resources are released even if disposing the
+            ' components throws.
+            MyBase.Dispose(disposing)
+        End Try
+
+    End Sub
 End Class
 End Namespace

@@ -1,5 +1,4 @@
 Imports Microsoft.Win32.TaskScheduler
-Imports AutomateScheduler.ADGather
 Imports System.ComponentModel
 Imports System.Drawing.Printing
 Imports Microsoft.Win32
