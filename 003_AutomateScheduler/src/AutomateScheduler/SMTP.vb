@@ -76,7 +76,7 @@ Public Class SMTP
         End Try
     End Function
     Private Sub EditConfigFile(ByVal loc As String)
-        Dim p = ""
+        Dim storedPassword = ""
         ' A new file starts as an empty appSettings skeleton, and SaveSetting below then adds the
         ' keys.
         If File.Exists(loc) = False Then
@@ -95,7 +95,7 @@ Public Class SMTP
                 ' stored password exists. The encrypted value must be read here, before the file
                 ' is recreated, or it would be lost.
                 If txtpw.Text = "-------------------------------------------" Then
-                    p = Config.GetSetting("SMTPpw", loc)
+                    storedPassword = Config.GetSetting("SMTPpw", loc)
                 End If
 
                 ' FileMode.Create truncates the file, so every old key is dropped. A username or
@@ -129,7 +129,7 @@ Public Class SMTP
             End If
             If txtpw.Text = "-------------------------------------------" Then
                 ' Writes back the already encrypted value read above, without encrypting it again.
-                Config.SaveSetting(loc, "SMTPpw", p)
+                Config.SaveSetting(loc, "SMTPpw", storedPassword)
             End If
         Catch exp As Exception
             MsgBox(exp.Message, MsgBoxStyle.Exclamation)
@@ -147,13 +147,13 @@ Public Class SMTP
     End Sub
 
     Public Sub sendMail()
-        Dim p As Integer
+        Dim port As Integer
         Try
-            Dim y As String = txtport.Text
-            If y.Length > 0 Then
+            Dim portText As String = txtport.Text
+            If portText.Length > 0 Then
                 ' Non-numeric text makes CInt throw, which is reported before any client is built.
-                ' An empty port leaves p at 0.
-                p = CInt(y)
+                ' An empty port leaves port at 0.
+                port = CInt(portText)
             End If
         Catch exp As Exception
             MsgBox(exp.Message, MsgBoxStyle.Exclamation)
@@ -179,7 +179,7 @@ Public Class SMTP
         End Try
 
         'Create a new SMTP client object and configure it.
-        Dim smtpClient As SmtpClient = New SmtpClient(txtHost.Text, p)
+        Dim smtpClient As SmtpClient = New SmtpClient(txtHost.Text, port)
         smtpClient.EnableSsl = ChkSSL.Checked
         If txtusername.Text <> "" Then
             ' A username means explicit credentials, so the logged-on user's default credentials

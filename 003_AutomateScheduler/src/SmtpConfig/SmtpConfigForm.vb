@@ -9,7 +9,7 @@ Namespace SmtpConfig
 Public Class SmtpConfigForm
 
     Dim objini As IniFile = New IniFile()
-    Dim miglobj2 As New MailOptions()
+    Dim objMailOptions As New MailOptions()
     Dim arrList As New ArrayList()
 
     Private Sub BtnSaveSMTPConfig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSaveSMTPConfig.Click
@@ -82,7 +82,7 @@ Public Class SmtpConfigForm
 
     Private Sub writeINIcontent(ByVal strfilename As String)
 
-        Dim STRtext As String = ""
+        Dim storedPassword As String = ""
 
         If System.IO.File.Exists(strfilename) = False Then
 
@@ -100,7 +100,7 @@ Public Class SmtpConfigForm
                 ' The mask means a stored password is kept unchanged. The encrypted value must be
                 ' read before FileMode.Create truncates the file, or it is lost.
                 If PasswordTextBox.Text = "************************" Then
-                    STRtext = objini.ReadValue("Password", strfilename)
+                    storedPassword = objini.ReadValue("Password", strfilename)
                 End If
                 'if yes then create file
                 Dim wr As New StreamWriter(File.Open(strfilename, FileMode.Create))
@@ -132,7 +132,7 @@ Public Class SmtpConfigForm
                 objini.WriteValue(strfilename, "Password", DataProtection.ProtectionHelper.ProtectText(PasswordTextBox.Text))
             End If
             If PasswordTextBox.Text = "************************" Then
-                objini.WriteValue(strfilename, "Password", STRtext)
+                objini.WriteValue(strfilename, "Password", storedPassword)
             End If
 
         Catch ex As Exception
