@@ -79,7 +79,7 @@ Partial Public Class AutoScheduler
         End If
 
     End Sub
-    Public Function SetControl(key As String) As Object
+    Public Function ReportSetting(key As String) As Object
         Return _configReader.GetSetting(key, ReportFile())
     End Function
 
@@ -90,22 +90,22 @@ Partial Public Class AutoScheduler
 
                 ChkEnableEmail.Checked = True
 
-                ChkAttachment.Checked = SetControl("attach")
-                ChkNotifylink.Checked = SetControl("NotifyLink")
-                TxbFrom.Text = SetControl("from")
-                TxbTo.Text = SetControl("to")
-                TxbSubject.Text = SetControl("subject")
-                RadioClearTxt.Checked = SetControl("cleartxt")
-                RadioHtml.Checked = SetControl("htmlmessage")
-                ChkEmbedHtml.Checked = SetControl("embed")
+                ChkAttachment.Checked = ReportSetting("attach")
+                ChkNotifylink.Checked = ReportSetting("NotifyLink")
+                TxbFrom.Text = ReportSetting("from")
+                TxbTo.Text = ReportSetting("to")
+                TxbSubject.Text = ReportSetting("subject")
+                RadioClearTxt.Checked = ReportSetting("cleartxt")
+                RadioHtml.Checked = ReportSetting("htmlmessage")
+                ChkEmbedHtml.Checked = ReportSetting("embed")
 
                 If ChkEmbedHtml.Checked = True Then
-                    RadioButton1.Checked = SetControl("tableblue")
-                    RadioButton2.Checked = SetControl("tablegrey")
+                    RadioButton1.Checked = ReportSetting("tableblue")
+                    RadioButton2.Checked = ReportSetting("tablegrey")
 
                 End If
 
-                RTxbMessage.Text = SetControl("messagebody")
+                RTxbMessage.Text = ReportSetting("messagebody")
             Else
                 ResetEmailSettings()
             End If
@@ -134,14 +134,14 @@ Partial Public Class AutoScheduler
 
                 ChkSaveLocations.Checked = True
 
-                ChkSaveLocal.Checked = SetControl("ChkSaveLocal")
-                ChkSharePoint.Checked = SetControl("ChkSharePoint")
-                ChkRemoteSave.Checked = SetControl("ChkRemoteSave")
+                ChkSaveLocal.Checked = ReportSetting("ChkSaveLocal")
+                ChkSharePoint.Checked = ReportSetting("ChkSharePoint")
+                ChkRemoteSave.Checked = ReportSetting("ChkRemoteSave")
 
                 'Textboxes have to be populated only after boolean stated in above
-                TxbLocalPath.Text = SetControl("TxbLocalPath")
-                TxbRemotePath.Text = SetControl("TxbRemotePath")
-                TxbRemotePath.Text = SetControl("TxbRemotePath")
+                TxbLocalPath.Text = ReportSetting("TxbLocalPath")
+                TxbRemotePath.Text = ReportSetting("TxbRemotePath")
+                TxbRemotePath.Text = ReportSetting("TxbRemotePath")
 
             Else
                 ResetSaveLocationSettings()
@@ -209,14 +209,14 @@ Partial Public Class AutoScheduler
 
                 ChkSaveLocations.Checked = True
 
-                ChkSaveLocal.Checked = SetControl("ChkSaveLocal")
-                ChkSharePoint.Checked = SetControl("ChkSharePoint")
-                ChkRemoteSave.Checked = SetControl("ChkRemoteSave")
+                ChkSaveLocal.Checked = ReportSetting("ChkSaveLocal")
+                ChkSharePoint.Checked = ReportSetting("ChkSharePoint")
+                ChkRemoteSave.Checked = ReportSetting("ChkRemoteSave")
 
                 'Textboxes have to be populated only after boolean stated in above
-                TxbLocalPath.Text = SetControl("TxbLocalPath")
-                TxbRemotePath.Text = SetControl("TxbRemotePath")
-                TxbRemotePath.Text = SetControl("TxbRemotePath")
+                TxbLocalPath.Text = ReportSetting("TxbLocalPath")
+                TxbRemotePath.Text = ReportSetting("TxbRemotePath")
+                TxbRemotePath.Text = ReportSetting("TxbRemotePath")
 
             Else
                 ResetSaveLocationSettings()
@@ -540,7 +540,7 @@ Partial Public Class AutoScheduler
         End If
     End Sub
 
-    Private Sub ReloadTasksOnLoad(sender As System.Object, e As System.EventArgs) Handles BtnRefresh.Click, ToolStripRefresh.Click
+    Private Sub RefreshTasksClick(sender As System.Object, e As System.EventArgs) Handles BtnRefresh.Click, ToolStripRefresh.Click
         LoadAllTasks()
 
         If ListView1.Items.Count = 0 Then
