@@ -54,13 +54,10 @@ Public Class EmailClient
     End Function
 
     Public Sub sendMail(ByVal smtpConnPri As SmtpClient)
-        Dim mailMsg As New MailMessage()
-
         Try
             If (attachments.Count <> 0) Then
             End If
 
-            Dim command As String = ""
             Try
                 Exit Try
             Catch ex As SmtpException
@@ -80,11 +77,8 @@ Public Class EmailClient
         Dim mailmesg As MailMessage
         mailmesg = New MailMessage
 
-        Dim mMail As MailMessage
-
-        mMail = mailmesg
-        mMail.Subject = Subj   ' set the subject name
-        mMail.To.Add(mTo)  ' add the TO address
+        mailmesg.Subject = Subj   ' set the subject name
+        mailmesg.To.Add(mTo)  ' add the TO address
 
         ' In VB, Nothing = "" is True, so a missing CC also skips the CC handling.
         If mCC = "" Then
@@ -97,30 +91,26 @@ Public Class EmailClient
             Dim ary() As String = mCC.Split(",")
 
             For Each cc In ary
-                mMail.CC.Add(cc)
+                mailmesg.CC.Add(cc)
             Next
         Else
-            mMail.CC.Add(mCC)
+            mailmesg.CC.Add(mCC)
         End If
 SkipCC:
-        mMail.From = New MailAddress("scheduler@mail.example")
+        mailmesg.From = New MailAddress("scheduler@mail.example")
 
         ' A Nothing body also fails this test and ends up as "".
         If mBody <> "" Then
-            mMail.Body = mBody
+            mailmesg.Body = mBody
         Else
-            mMail.Body = ""
+            mailmesg.Body = ""
         End If
 
         If mAttach Then
             For i As Integer = 0 To attachments.Count - 1
-                mMail.Attachments.Add(New System.Net.Mail.Attachment(CType(attachments(i), String)))
+                mailmesg.Attachments.Add(New System.Net.Mail.Attachment(CType(attachments(i), String)))
             Next
         End If
-
-        ' mMail and mailmesg are the same object. Clearing mMail only drops the alias, and the
-        ' returned message keeps all its settings.
-        mMail = Nothing
 
         Return mailmesg
 

@@ -353,7 +353,7 @@ Public Class SmtpConfigForm
         Me.Close()
     End Sub
 
-    Private Sub AutoSend_EmailSettings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SmtpConfigForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
 
